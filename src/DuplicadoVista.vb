@@ -151,7 +151,7 @@ Public Class DuplicadoVista
         Dim anioactual As String = DateTime.Now.ToString("yy")
         ' Shows a dash followed by the current year in two digits.
         LabelAnio.Text = "-" & anioactual
-        Plogo.Load(Application.StartupPath & "\\imagenes\\logo.png")
+        Plogo.Load(IO.Path.Combine(Application.StartupPath, "imagenes", "logo.png"))
         ' TxtBuscar is read-only, so this shared value is the only source of the number to search.
         TxtBuscar.Text = Conexion.NumComprobanteDuplicado
         buscaraltoque()

@@ -40,7 +40,7 @@ Public Class reportedeconceptos
         grddetalle.AllowUserToAddRows = False
 
     End Sub
-    Sub FormatearGridDetallado()
+    Shared Sub FormatearGridDetallado(grddetalle As DataGridView)
         ' Verificar si el DataGridView tiene columnas antes de intentar formatearlas
         If grddetalle.Columns.Count = 0 Then
             Exit Sub ' Si no hay columnas, salir del procedimiento
@@ -526,7 +526,7 @@ Public Class reportedeconceptos
                 End If
 
 
-                FormatearGridDetallado()
+                FormatearGridDetallado(grddetalle)
 
                 Dim fila As Integer
                 Dim f As Integer
