@@ -1,0 +1,126 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one UI thread against the API stand-in, and answers the modal
+''' windows that open while a test works: message boxes get Yes (else OK) and their text is kept in
+''' Mensajes; a form awaited with AlAbrir gets the test's action.
+''' </summary>
+Friend Module Ui
+    Public ReadOnly Mensajes As New List(Of String)
+    Private ReadOnly esperas As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly atendidos As New HashSet(Of Form)
+    Private ancla As Control
+    Private servidor As Process
+    Public Puerto As Integer
+    Public ArchivoDatos As String
+
+    Public ReadOnly Property Formas As DortaBex.My.MyProject.MyForms
+        Get
+            Return DortaBex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Starts the API stand-in on a free port with a fresh data file, once per run.</summary>
+    Public Sub IniciarServidor(Optional nuevo As Boolean = False)
+        If servidor IsNot Nothing AndAlso Not servidor.HasExited Then Return
+        If Puerto = 0 Then
+            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Puerto = CType(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            ArchivoDatos = Path.Combine(Path.GetTempPath(), "dortabex-" & Puerto & ".json")
+            File.Delete(ArchivoDatos)
+        End If
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ApiServer.exe")
+        servidor = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Puerto} ""{ArchivoDatos}""") With {.UseShellExecute = False})
+        Dim este = servidor
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() If Not este.HasExited Then este.Kill()
+        DortaBex.ApiClient.ApiBaseUrl = $"http://localhost:{Puerto}/api/"
+        Dim ping As Newtonsoft.Json.Linq.JObject = Nothing
+        For i = 1 To 100
+            ping = DortaBex.ApiClient.GetSync("ping", Nothing)
+            If ping("success").ToObject(Of Boolean)() Then Return
+            Thread.Sleep(100)
+        Next
+        Throw New Exception("El servidor de prueba no respondió: " & ping.ToString())
+    End Sub
+
+    Public Sub DetenerServidor()
+        servidor.Kill()
+        servidor.WaitForExit()
+    End Sub
+
+    ''' <summary>Signs in as the seeded user, as the sign-in form does, without showing it.</summary>
+    Public Sub Ingresar()
+        IniciarServidor()
+        Ejecutar(Sub() DortaBex.Conexion.UsuarioRegistrado("70000001"))
+    End Sub
+
+    ''' <summary>Runs accion on the UI thread and waits for it; its exception fails the test.</summary>
+    Public Sub Ejecutar(accion As Action)
+        If ancla Is Nothing Then
+            Dim listo As New ManualResetEvent(False)
+            Dim hilo As New Thread(Sub()
+                                       ancla = New Control()
+                                       ancla.CreateControl()
+                                       Dim reloj As New System.Windows.Forms.Timer With {.Interval = 150}
+                                       AddHandler reloj.Tick, AddressOf Atender
+                                       reloj.Start()
+                                       listo.Set()
+                                       Application.Run()
+                                   End Sub)
+            hilo.SetApartmentState(ApartmentState.STA)
+            hilo.IsBackground = True
+            hilo.Start()
+            listo.WaitOne()
+        End If
+        Dim fallo As Exception = Nothing
+        ancla.Invoke(Sub()
+                         Try
+                             accion()
+                         Catch ex As Exception
+                             fallo = ex
+                         End Try
+                     End Sub)
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
+    End Sub
+
+    ''' <summary>The next time a form of type T shows, accion runs on it.</summary>
+    Public Sub AlAbrir(Of T As Form)(accion As Action(Of T))
+        SyncLock esperas
+            esperas.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) accion(CType(f, T))))
+        End SyncLock
+    End Sub
+
+    Private Sub Atender(sender As Object, e As EventArgs)
+        atendidos.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible OrElse atendidos.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                atendidos.Add(f)
+                Dim texto = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
+                    Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f))).FirstOrDefault(Function(s) s <> "" AndAlso s <> f.Text)
+                Mensajes.Add(texto)
+                Dim botones = f.Controls.OfType(Of Button)().ToList()
+                Dim si = botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
+                If si Is Nothing Then si = botones.First()
+                si.PerformClick()
+                Continue For
+            End If
+            Dim espera As KeyValuePair(Of Type, Action(Of Form))
+            SyncLock esperas
+                espera = esperas.FirstOrDefault(Function(x) x.Key Is f.GetType())
+                If espera.Key Is Nothing Then Continue For
+                esperas.Remove(espera)
+            End SyncLock
+            atendidos.Add(f)
+            espera.Value.Invoke(f)
+        Next
+    End Sub
+End Module
