@@ -45,9 +45,10 @@ Public Class EmisiondeComprobante
 
     Private Sub BtnAgregarConcepto_Click(sender As Object, e As EventArgs) Handles BtnAgregarConcepto.Click
         ListaConceptos.ShowDialog()
+        calculartotal()
     End Sub
 
-    Private Sub DgvConceptos_RowsChanged(sender As Object, e As EventArgs) Handles DgvConceptos.RowsAdded, DgvConceptos.RowsRemoved
+    Private Sub DgvConceptos_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles DgvConceptos.RowsRemoved
         calculartotal()
     End Sub
 

@@ -142,7 +142,7 @@ Public Class EstudiantesyApoderados
             TextBox1.Text = DNI
             TextBox2.Text = NComplet
             TextBox3.Text = ""
-            TextBoxApoderado.Text = ""
+            TextBoxApoderado.Text = DNI
         Catch ex As Exception
             MsgBox("Error al seleccionar el registro, verifique.")
         End Try

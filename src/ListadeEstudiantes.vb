@@ -117,6 +117,7 @@ Public Class ListadeEstudiantes
         EmisiondeComprobante.TxtDniEstudiante.Text = TextBox1.Text
         EmisiondeComprobante.TxtNombreestudiante.Text = TextBox2.Text
         EmisiondeComprobante.TxtGrado.Text = ""
+        buscarapoderado1()
         Me.Close()
     End Sub
 
@@ -140,7 +141,7 @@ Public Class ListadeEstudiantes
             TextBox1.Text = Dni
             TextBox2.Text = Mostraplena
             TextBox3.Text = ""
-            TextBoxApoderado.Text = ""
+            TextBoxApoderado.Text = Dni
         Catch ex As Exception
             MsgBox("Error al seleccionar el registro, verifique.")
             EmisiondeComprobante.TxtDniApodeX.Text = ""

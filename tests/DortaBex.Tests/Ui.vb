@@ -15,6 +15,7 @@ Friend Module Ui
     Public ReadOnly Mensajes As New List(Of String)
     Private ReadOnly esperas As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly atendidos As New HashSet(Of Form)
+    Private ReadOnly vistas As New HashSet(Of Form)
     Private ancla As Control
     Private servidor As Process
     Public Puerto As Integer
@@ -37,6 +38,10 @@ Friend Module Ui
             ArchivoDatos = Path.Combine(Path.GetTempPath(), "dortabex-" & Puerto & ".json")
             File.Delete(ArchivoDatos)
         End If
+        ' The program reads its logo beside the running executable, which here is the test host.
+        Dim logo = Path.Combine(Application.StartupPath, "imagenes", "logo.png")
+        Directory.CreateDirectory(Path.GetDirectoryName(logo))
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "imagenes", "logo.png"), logo, True)
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ApiServer.exe")
         servidor = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Puerto} ""{ArchivoDatos}""") With {.UseShellExecute = False})
         Dim este = servidor
@@ -69,9 +74,6 @@ Friend Module Ui
             Dim hilo As New Thread(Sub()
                                        ancla = New Control()
                                        ancla.CreateControl()
-                                       Dim reloj As New System.Windows.Forms.Timer With {.Interval = 150}
-                                       AddHandler reloj.Tick, AddressOf Atender
-                                       reloj.Start()
                                        listo.Set()
                                        Application.Run()
                                    End Sub)
@@ -79,6 +81,15 @@ Friend Module Ui
             hilo.IsBackground = True
             hilo.Start()
             listo.WaitOne()
+            ' Posted rather than timed, so that the UI thread answers even inside a modal loop.
+            Dim vigia As New Thread(Sub()
+                                        While True
+                                            Thread.Sleep(150)
+                                            ancla.BeginInvoke(New Action(AddressOf Atender))
+                                        End While
+                                    End Sub)
+            vigia.IsBackground = True
+            vigia.Start()
         End If
         Dim fallo As Exception = Nothing
         ancla.Invoke(Sub()
@@ -91,6 +102,38 @@ Friend Module Ui
         If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
     End Sub
 
+    ''' <summary>A key pressed in a control, as the keyboard sends it.</summary>
+    Public Sub Tecla(control As Control, tecla As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
+    End Sub
+
+    ''' <summary>Selects the first row of the grid whose cell in that column holds valor.</summary>
+    Public Sub Elegir(grilla As DataGridView, columna As Integer, valor As String)
+        grilla.CurrentCell = grilla.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(columna).Value) = valor).Cells(columna)
+    End Sub
+
+    Public Function PdfsImpresos() As List(Of String)
+        Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        If Not Directory.Exists(carpeta) Then Return New List(Of String)
+        Return New DirectoryInfo(carpeta).GetFiles("*.pdf").OrderBy(Function(f) f.LastWriteTimeUtc).ThenBy(Function(f) f.Name).Select(Function(f) f.FullName).ToList()
+    End Function
+
+    ''' <summary>The text of each ticket printed after the first antes, once cuantos more have landed in ~/PDF.</summary>
+    Public Function Tickets(antes As Integer, cuantos As Integer) As List(Of String)
+        For i = 1 To 200
+            Dim pdfs = PdfsImpresos()
+            If pdfs.Count >= antes + cuantos Then
+                Thread.Sleep(500)
+                Return pdfs.Skip(antes).Select(Function(pdf)
+                                                   Dim p = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{pdf}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                                   Return p.StandardOutput.ReadToEnd()
+                                               End Function).ToList()
+            End If
+            Thread.Sleep(100)
+        Next
+        Throw New Exception("No llegaron los tickets a ~/PDF")
+    End Function
+
     ''' <summary>The next time a form of type T shows, accion runs on it.</summary>
     Public Sub AlAbrir(Of T As Form)(accion As Action(Of T))
         SyncLock esperas
@@ -98,28 +141,32 @@ Friend Module Ui
         End SyncLock
     End Sub
 
-    Private Sub Atender(sender As Object, e As EventArgs)
+    Private Sub Atender()
         atendidos.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse atendidos.Contains(f) Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                atendidos.Add(f)
-                Dim texto = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
-                    Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f))).FirstOrDefault(Function(s) s <> "" AndAlso s <> f.Text)
-                Mensajes.Add(texto)
-                Dim botones = f.Controls.OfType(Of Button)().ToList()
-                Dim si = botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
-                If si Is Nothing Then si = botones.First()
-                si.PerformClick()
-                Continue For
-            End If
+        ' A modal form shown again may not come back into OpenForms, so every form seen is kept.
+        vistas.UnionWith(Application.OpenForms.Cast(Of Form)())
+        vistas.RemoveWhere(Function(x) x.IsDisposed)
+        ' Message boxes first: a form awaited gets its action only once none is open, as a user
+        ' answers the box before going on.
+        Dim cajas = vistas.Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+        For Each f In cajas.Where(Function(c) Not atendidos.Contains(c))
+            atendidos.Add(f)
+            Dim texto = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
+                Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f))).FirstOrDefault(Function(s) s <> "" AndAlso s <> f.Text)
+            Mensajes.Add(texto)
+            Dim botones = f.Controls.OfType(Of Button)().ToList()
+            Dim si = botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes)
+            If si Is Nothing Then si = botones.First()
+            si.PerformClick()
+        Next
+        If cajas.Count > 0 Then Return
+        For Each f In vistas.Where(Function(x) x.Visible).ToList()
             Dim espera As KeyValuePair(Of Type, Action(Of Form))
             SyncLock esperas
                 espera = esperas.FirstOrDefault(Function(x) x.Key Is f.GetType())
                 If espera.Key Is Nothing Then Continue For
                 esperas.Remove(espera)
             End SyncLock
-            atendidos.Add(f)
             espera.Value.Invoke(f)
         Next
     End Sub
