@@ -113,7 +113,7 @@ Namespace DevComponents.DotNetBar
         Inherits System.ComponentModel.Component
 
         Public Property Name As String
-        Public Property Text As String
+        Public Property Text As String = ""
         Public Property Visible As Boolean = True
         Public Property Symbol As String
         Public Property SymbolColor As Color
@@ -322,7 +322,7 @@ End Namespace
 Namespace DevComponents.Editors
 
     Public Class ComboItem
-        Public Property Text As String
+        Public Property Text As String = ""
 
         Public Overrides Function ToString() As String
             Return Text

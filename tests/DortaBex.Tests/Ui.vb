@@ -75,7 +75,10 @@ Friend Module Ui
                                        ancla = New Control()
                                        ancla.CreateControl()
                                        listo.Set()
-                                       Application.Run()
+                                       ' Application.Exit, as Salir calls it, ends a loop: the next one takes over.
+                                       Do
+                                           Application.Run()
+                                       Loop
                                    End Sub)
             hilo.SetApartmentState(ApartmentState.STA)
             hilo.IsBackground = True
@@ -136,8 +139,12 @@ Friend Module Ui
 
     ''' <summary>The next time a form of type T shows, accion runs on it.</summary>
     Public Sub AlAbrir(Of T As Form)(accion As Action(Of T))
+        AlAbrir(GetType(T), Sub(f) accion(CType(f, T)))
+    End Sub
+
+    Public Sub AlAbrir(tipo As Type, accion As Action(Of Form))
         SyncLock esperas
-            esperas.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) accion(CType(f, T))))
+            esperas.Add(New KeyValuePair(Of Type, Action(Of Form))(tipo, accion))
         End SyncLock
     End Sub
 
