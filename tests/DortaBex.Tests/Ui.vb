@@ -115,6 +115,19 @@ Friend Module Ui
         grilla.CurrentCell = grilla.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(columna).Value) = valor).Cells(columna)
     End Sub
 
+    ''' <summary>A click on the text of a grid cell: it becomes the current cell, then the grid raises its click events.</summary>
+    Public Sub ClicCelda(grilla As DataGridView, fila As Integer, columna As Integer)
+        grilla.CurrentCell = grilla.Rows(fila).Cells(columna)
+        Dim args = {New DataGridViewCellEventArgs(columna, fila)}
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grilla, args)
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grilla, args)
+    End Sub
+
+    ''' <summary>Focus leaving a box: its Validated handler runs.</summary>
+    Public Sub Validar(control As Control)
+        GetType(Control).GetMethod("OnValidated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     Public Function PdfsImpresos() As List(Of String)
         Dim carpeta = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         If Not Directory.Exists(carpeta) Then Return New List(Of String)
