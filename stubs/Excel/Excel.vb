@@ -70,9 +70,10 @@ Namespace Microsoft.Office.Interop.Excel
             While rejilla.ColumnCount < columnas
                 rejilla.Columns.Add(Range.Letras(rejilla.ColumnCount + 1), Range.Letras(rejilla.ColumnCount + 1))
             End While
-            If rejilla.RowCount < filas Then rejilla.Rows.Add(filas - rejilla.RowCount)
+            While rejilla.RowCount < filas
+                rejilla.Rows(rejilla.Rows.Add()).HeaderCell.Value = rejilla.RowCount.ToString()
+            End While
             For Each celda In HojaActiva.Celdas
-                rejilla.Rows(celda.Key.Y - 1).HeaderCell.Value = celda.Key.Y.ToString()
                 rejilla.Rows(celda.Key.Y - 1).Cells(celda.Key.X - 1).Value = HojaActiva.Texto(celda.Key)
             Next
         End Sub
