@@ -28,7 +28,7 @@ Friend Module Ui
     End Property
 
     ''' <summary>Starts the API stand-in on a free port with a fresh data file, once per run.</summary>
-    Public Sub IniciarServidor(Optional nuevo As Boolean = False)
+    Public Sub IniciarServidor()
         If servidor IsNot Nothing AndAlso Not servidor.HasExited Then Return
         If Puerto = 0 Then
             Dim l As New TcpListener(IPAddress.Loopback, 0)
