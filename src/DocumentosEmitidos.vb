@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop.Excel
 Public Class DocumentosEmitidos
 
     Dim dv As DataView = New DataView()
-    Public Sub FormatearGrid()
+    Public Shared Sub FormatearGrid(grddetalle As DataGridView)
         ' When DataSource is Nothing there are no columns, so this returns. Otherwise at least
         ' five columns are required in this order.
         If grddetalle.Columns.Count = 0 Then Return
@@ -298,7 +298,7 @@ Public Class DocumentosEmitidos
 
         End If
 
-        FormatearGrid()
+        FormatearGrid(grddetalle)
         Dim i As Integer
         ' The label ends on Rows.Count. That is the record count because AllowUserToAddRows is
         ' False, so there is no placeholder row.

@@ -19,13 +19,7 @@ Public Class DuplicadoRango
         Else
             grddetalle.DataSource = Nothing
         End If
-        If grddetalle.Columns.Count = 0 Then Return
-        grddetalle.Columns(0).HeaderText = "N° RC"
-        grddetalle.Columns(1).HeaderText = "FECHA"
-        grddetalle.Columns(2).HeaderText = "DNI"
-        grddetalle.Columns(3).HeaderText = "APELLIDOS Y NOMBRES"
-        grddetalle.Columns(4).HeaderText = "TOTAL"
-        grddetalle.Columns(3).Width = grddetalle.Width * 0.45
+        DocumentosEmitidos.FormatearGrid(grddetalle)
     End Sub
 
     ''' <summary>The chosen receipt's number is what DuplicadoVista searches for.</summary>
