@@ -103,7 +103,7 @@ Public Class Principal
     End Sub
     'Configuracion
     Private Sub Metrocambiopassword_Click(sender As Object, e As EventArgs) Handles Metrocambiopassword.Click
-        cambioPassword.ShowDialog()
+        If cambioPassword.ShowDialog() = DialogResult.OK Then Application.Exit()
     End Sub
     Private Sub MetroImpresion_Click(sender As Object, e As EventArgs) Handles MetroImpresion.Click
         MisConfiguraciones.ShowDialog()

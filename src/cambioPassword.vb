@@ -31,7 +31,9 @@ Public Class cambioPassword
                     If result("success").ToString().ToLower() = "true" Then
                         MsgBox("El cambio de contraseña fue correcto, se cerrará el programa.", MsgBoxStyle.Exclamation)
                         limpiar()
-                        Application.Exit()
+                        ' Principal ends the program once this dialog's loop is over: called in here,
+                        ' Application.Exit under Mono ends only this loop.
+                        Me.DialogResult = DialogResult.OK
                     Else
                         Dim errMsg As String = ApiClient.GetStringValue(result, "message")
                         If errMsg = "" Then

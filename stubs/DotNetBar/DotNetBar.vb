@@ -182,6 +182,20 @@ Namespace DevComponents.DotNetBar.Controls
 
     Public Class DataGridViewX
         Inherits DataGridView
+
+        ''' <summary>
+        ''' A grid that loses a column shows from its first column again, as when a new source replaces
+        ''' its columns. Mono's grid keeps the first column it was scrolled to in a private field that no
+        ''' public member resets, and paints and binds from it even when fewer columns are left.
+        ''' </summary>
+        Protected Overrides Sub OnColumnRemoved(e As DataGridViewColumnEventArgs)
+            GetType(DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.SetValue(Me, 0)
+            HorizontalScrollingOffset = 0
+            For Each barra In Controls.OfType(Of HScrollBar)()
+                barra.Value = 0
+            Next
+            MyBase.OnColumnRemoved(e)
+        End Sub
     End Class
 
     Public Class ComboBoxEx
@@ -207,6 +221,12 @@ Namespace DevComponents.DotNetBar.Controls
                 Next
             End If
             MyBase.OnCheckedChanged(e)
+        End Sub
+
+        ''' <summary>With the RadioButton style, a click on the checked one leaves it checked.</summary>
+        Protected Overrides Sub OnClick(e As EventArgs)
+            AutoCheck = Not (Checked AndAlso CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton)
+            MyBase.OnClick(e)
         End Sub
     End Class
 

@@ -65,6 +65,9 @@ Public Class ConsultasTests
                      Dim reporte = Formas.reportedeconceptos
                      reporte.Show()
                      Assert.Contains("601", CType(reporte.CmbEstado.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("cod_producto"))))
+                     ' A click on the option already chosen leaves it chosen, as a radio button.
+                     Clic(reporte.CheckGeneral)
+                     Assert.True(reporte.CheckGeneral.Checked)
                      reporte.btnmostrar.PerformClick()
                      Dim fila = reporte.grddetalle.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "601")
                      Assert.Equal("3", fila.Cells(0).Value)
@@ -73,12 +76,17 @@ Public Class ConsultasTests
                      Assert.Equal(Format(total, "##,##0.00"), reporte.txttotal.Text)
 
                      reporte.CmbEstado.SelectedValue = "601"
-                     reporte.CheckConceptos.Checked = True
+                     Clic(reporte.CheckConceptos)
                      Assert.False(reporte.CheckGeneral.Checked)
                      reporte.btnmostrar.PerformClick()
                      Assert.Equal({"601", "601"}, reporte.grddetalle.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
                      Assert.Equal(" 75.00", reporte.txttotal.Text)
-                     reporte.CheckGeneral.Checked = True
+                     ' Scrolled right to the amounts, the General report's fewer columns still paint.
+                     DesplazarALaDerecha(reporte.grddetalle)
+                     Clic(reporte.CheckGeneral)
+                     reporte.btnmostrar.PerformClick()
+                     Pintar(reporte.grddetalle)
+                     Assert.Equal(4, reporte.grddetalle.ColumnCount)
                      reporte.Close()
                  End Sub)
     End Sub
@@ -107,27 +115,41 @@ Public Class ConsultasTests
     End Sub
 
     <Fact>
-    Public Sub CambioDePasswordPideLaAnteriorYDosIgualesYLaSiguienteEntradaLaUsa()
+    Public Sub CambioDePasswordPideLaAnteriorYDosIgualesTerminaElProgramaYLaSiguienteEntradaLaUsa()
         Ingresar()
         Mensajes.Clear()
+        Dim principal As Principal = Nothing
+        Dim lazos = LazosTerminados
         Try
             Ejecutar(Sub()
-                         Dim cambio = Formas.cambioPassword
-                         cambio.Show()
-                         cambio.txtcontraAnterior.Text = "9999"
-                         cambio.btnCambiar.PerformClick()
-                         cambio.txtcontraAnterior.Text = "1234"
-                         cambio.txtcontraNueva.Text = "abcd"
-                         cambio.txtcontraNueva2.Text = "abce"
-                         cambio.btnCambiar.PerformClick()
-                         cambio.txtcontraNueva2.Text = "abcd"
-                         cambio.btnCambiar.PerformClick()
-                         Assert.True(cambio.IsDisposed)
+                         principal = Formas.Principal
+                         principal.Show()
+                         AlAbrir(Of cambioPassword)(Sub(cambio)
+                                                        cambio.txtcontraAnterior.Text = "9999"
+                                                        cambio.btnCambiar.PerformClick()
+                                                        cambio.txtcontraAnterior.Text = "1234"
+                                                        cambio.txtcontraNueva.Text = "abcd"
+                                                        cambio.txtcontraNueva2.Text = "abce"
+                                                        cambio.btnCambiar.PerformClick()
+                                                        cambio.txtcontraNueva2.Text = "abcd"
+                                                        cambio.btnCambiar.PerformClick()
+                                                    End Sub)
+                         principal.Metrocambiopassword.RaiseClick()
                      End Sub)
+            ' The program's own message loop ends, as after Salir.
+            For i = 1 To 50
+                If LazosTerminados > lazos Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(lazos + 1, LazosTerminados)
             Ejecutar(Sub()
+                         Assert.True(principal.IsDisposed)
                          Dim login = Formas.Login
                          login.Show()
                          login.TxtDni.Text = "70000001"
+                         login.TxtClave.Text = "1234"
+                         login.BtnIngresar.PerformClick()
+                         Assert.True(login.Visible)
                          login.TxtClave.Text = "abcd"
                          login.BtnIngresar.PerformClick()
                          Assert.True(Formas.Principal.Visible)
@@ -135,8 +157,11 @@ Public Class ConsultasTests
                      End Sub)
         Finally
             ApiClient.PostSync("auth.cambiar_password", New Dictionary(Of String, String) From {{"dni_user", "70000001"}, {"nueva_clave", "1234"}})
+            ' The program has ended: the next test starts with a new dialog, as a new start would.
+            Ejecutar(Sub() Formas.cambioPassword = Nothing)
         End Try
-        Assert.Equal({"La contraseña anterior no es correcta.", "Las nuevas contraseñas no son iguales", "El cambio de contraseña fue correcto, se cerrará el programa."}, Mensajes)
+        Assert.Equal({"La contraseña anterior no es correcta.", "Las nuevas contraseñas no son iguales", "El cambio de contraseña fue correcto, se cerrará el programa.",
+                     "La contraseña no es correcta, verifique."}, Mensajes)
     End Sub
 
     <Fact>

@@ -27,6 +27,20 @@ Public Class ReporteDetalladoTests
                      Dim total = lineas.Sum(Function(l) CDec(l("subtotal"))) + 300.5D
                      Assert.Equal(total.ToString("#,##0.00"), reporte.txttotal.Text)
                      Assert.Equal("SUBTOTAL", reporte.grddetalle.Columns(10).HeaderText)
+
+                     ' Scrolled right to the amounts, a range with nothing empties the grid, which still paints.
+                     DesplazarALaDerecha(reporte.grddetalle)
+                     reporte.dtfecini.Value = New Date(2001, 1, 1)
+                     reporte.dtfecfin.Value = New Date(2001, 1, 2)
+                     reporte.btnmostrar.PerformClick()
+                     Pintar(reporte.grddetalle)
+                     Assert.Equal("0", reporte.lblnum.Text)
+                     Assert.Equal("", reporte.txttotal.Text)
+                     reporte.dtfecini.Value = Date.Today
+                     reporte.dtfecfin.Value = Date.Today
+                     reporte.btnmostrar.PerformClick()
+                     Pintar(reporte.grddetalle)
+                     Assert.Equal(lineas.Count + 3, reporte.grddetalle.Rows.Count)
                      reporte.Close()
                  End Sub)
     End Sub

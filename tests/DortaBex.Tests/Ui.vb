@@ -20,6 +20,8 @@ Friend Module Ui
     Private servidor As Process
     Public Puerto As Integer
     Public ArchivoDatos As String
+    ''' <summary>How many times the UI thread's message loop has ended, as Application.Exit ends the program's.</summary>
+    Public LazosTerminados As Integer
 
     Public ReadOnly Property Formas As DortaBex.My.MyProject.MyForms
         Get
@@ -78,6 +80,7 @@ Friend Module Ui
                                        ' Application.Exit, as Salir calls it, ends a loop: the next one takes over.
                                        Do
                                            Application.Run()
+                                           LazosTerminados += 1
                                        Loop
                                    End Sub)
             hilo.SetApartmentState(ApartmentState.STA)
@@ -110,6 +113,19 @@ Friend Module Ui
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {New KeyEventArgs(tecla)})
     End Sub
 
+    ''' <summary>A click on the control, as the mouse gives it.</summary>
+    Public Sub Clic(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The grid's horizontal scroll bar dragged to its end, as a user scrolls right.</summary>
+    Public Sub DesplazarALaDerecha(grilla As DataGridView)
+        Pintar(grilla)
+        Dim barra = grilla.Controls.OfType(Of HScrollBar)().Single()
+        barra.Value = barra.Maximum
+        GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(barra, {New ScrollEventArgs(ScrollEventType.ThumbPosition, barra.Value)})
+    End Sub
+
     ''' <summary>Selects the first row of the grid whose cell in that column holds valor.</summary>
     Public Sub Elegir(grilla As DataGridView, columna As Integer, valor As String)
         grilla.CurrentCell = grilla.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(columna).Value) = valor).Cells(columna)
@@ -121,6 +137,11 @@ Friend Module Ui
         Dim args = {New DataGridViewCellEventArgs(columna, fila)}
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grilla, args)
         GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grilla, args)
+    End Sub
+
+    ''' <summary>The control paints itself as on the screen; an error in its painting fails the test.</summary>
+    Public Sub Pintar(control As Control)
+        control.DrawToBitmap(New Drawing.Bitmap(control.Width, control.Height), control.ClientRectangle)
     End Sub
 
     ''' <summary>Focus leaving a box: its Validated handler runs.</summary>
