@@ -32,6 +32,9 @@ Friend Module Ui
     ''' <summary>Starts the API stand-in on a free port with a fresh data file, once per run.</summary>
     Public Sub IniciarServidor()
         If servidor IsNot Nothing AndAlso Not servidor.HasExited Then Return
+        ' The UI thread opens the display first: under Mono, opening it after a Process.Start now and
+        ' then fails with "Could not open display", and the run then waits for that thread forever.
+        Ejecutar(Sub() Application.DoEvents())
         If Puerto = 0 Then
             Dim l As New TcpListener(IPAddress.Loopback, 0)
             l.Start()
@@ -73,10 +76,18 @@ Friend Module Ui
     Public Sub Ejecutar(accion As Action)
         If ancla Is Nothing Then
             Dim listo As New ManualResetEvent(False)
+            Dim sinPantalla As Exception = Nothing
             Dim hilo As New Thread(Sub()
-                                       ancla = New Control()
-                                       ancla.CreateControl()
-                                       listo.Set()
+                                       ' Mono now and then cannot open the display; the tests then fail instead of waiting.
+                                       Try
+                                           ancla = New Control()
+                                           ancla.CreateControl()
+                                       Catch ex As Exception
+                                           sinPantalla = ex
+                                           Return
+                                       Finally
+                                           listo.Set()
+                                       End Try
                                        ' Application.Exit, as Salir calls it, ends a loop: the next one takes over.
                                        Do
                                            Application.Run()
@@ -87,6 +98,10 @@ Friend Module Ui
             hilo.IsBackground = True
             hilo.Start()
             listo.WaitOne()
+            If sinPantalla IsNot Nothing Then
+                ancla = Nothing
+                Throw New Exception(sinPantalla.ToString(), sinPantalla)
+            End If
             ' Posted rather than timed, so that the UI thread answers even inside a modal loop.
             Dim vigia As New Thread(Sub()
                                         While True
