@@ -150,9 +150,11 @@ Module ApiClient
     ' Helper para obtener valor de una fila
     Public Function GetStringValue(json As JObject, key As String) As String
         Dim row = json("data")
-        If row IsNot Nothing AndAlso row(key) IsNot Nothing Then
+        If row IsNot Nothing AndAlso row.Type = JTokenType.Object AndAlso row(key) IsNot Nothing Then
             Return row(key).ToString()
         End If
+        ' A failure comes with data null and its "message" beside it, at the top level.
+        If json(key) IsNot Nothing Then Return json(key).ToString()
         Return ""
     End Function
 

@@ -5,7 +5,6 @@ Module Conexion
     Public DniLogueado As String
     Public UsuarioLogueado As String
     Public NombreLogueado As String
-    Public PassLogueado As String
     Public ds As New DataSet
     Public ingresodiario As String
     Public confiImpresiondoble As Integer
@@ -21,7 +20,6 @@ Module Conexion
                 Dim ap1 As String = ApiClient.GetStringValue(jsonResp, "ap1")
                 Dim ap2 As String = ApiClient.GetStringValue(jsonResp, "ap2")
                 Dim nom As String = ApiClient.GetStringValue(jsonResp, "nombre")
-                PassLogueado = ApiClient.GetStringValue(jsonResp, "clave")
                 Dim Mayu As String = StrConv(nom, VbStrConv.ProperCase)
                 UsuarioLogueado = ap1 & " " & ap2 & " " & Mayu
                 NombreLogueado = nom
@@ -32,12 +30,12 @@ Module Conexion
         Return resp
     End Function
 
-    Public Function Contrasena(nombreUsuario As String) As String
-        Dim resp As String = ""
+    Public Function Contrasena(nombreUsuario As String, clave As String) As Boolean
+        Dim resp As Boolean = False
         Try
-            Dim jsonResp = ApiClient.GetSync("auth.clave", New Dictionary(Of String, String) From {{"dni_user", nombreUsuario}})
+            Dim jsonResp = ApiClient.PostSync("auth.clave", New Dictionary(Of String, String) From {{"dni_user", nombreUsuario}, {"clave", clave}})
             If jsonResp("success").ToString().ToLower() = "true" Then
-                resp = ApiClient.GetStringValue(jsonResp, "clave")
+                resp = True
             End If
         Catch ex As Exception
             MsgBox("Contraseña invalida" & ex.ToString)

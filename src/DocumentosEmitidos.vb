@@ -72,8 +72,9 @@ Public Class DocumentosEmitidos
     Public Function GridAExcel(ByVal ElGrid As DataGridView) As Boolean
         ProgressBar1.Visible = True
         ProgressBar1.Value = 0
-        ' Value runs from 0 to RowCount - 1 in the loop below, so the last row fills the bar.
-        ProgressBar1.Maximum = ElGrid.RowCount - 1
+        ' Value runs from 0 to RowCount - 1 in the loop below, so the last row fills the bar. An
+        ' empty grid keeps 0, as a negative Maximum throws.
+        ProgressBar1.Maximum = Math.Max(ElGrid.RowCount - 1, 0)
         Dim Aplicacion As Microsoft.Office.Interop.Excel.Application
         Dim LibroTrabajo As Microsoft.Office.Interop.Excel.Workbook
         Dim HojaTrabajo As Microsoft.Office.Interop.Excel.Worksheet
@@ -115,6 +116,7 @@ Public Class DocumentosEmitidos
             Aplicacion = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error al exportar a Excel")
+            Aplicacion.Quit()
             Return False
         End Try
         Return True
@@ -160,8 +162,8 @@ Public Class DocumentosEmitidos
             ' "Z" the letter wraps to "A" and a prefix letter is added, so the 27th visible column
             ' is "AA".
             Dim cont As Byte = 64
-            Dim s_separadorDecimal As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator   'Separador Decimal Ej: 0.00
-            Dim s_separadorMiles As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberGroupSeparator       'Separador de Miles: Ej: 1,000.00
+            Dim s_separadorDecimal As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberDecimalSeparator   'Separador Decimal Ej: 0.00
+            Dim s_separadorMiles As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberGroupSeparator       'Separador de Miles: Ej: 1,000.00
             Dim col_let As String = ""
             Dim s_col_let As String = ""
             Dim s_col_let_cont As Byte = 64
@@ -192,8 +194,8 @@ Public Class DocumentosEmitidos
                     Colu.EntireColumn.Font.Size = 8
                     'Las columnas numericas se muestran con separador de miles y dos decimales.
                     If (columna.ValueType Is GetType(Decimal) OrElse columna.ValueType Is GetType(Double)) Then
-                        ' The format is built from the current culture's separators. With "," and
-                        ' "." it becomes "#,0.00".
+                        ' NumberFormat takes Excel's invariant codes, so the separators are the
+                        ' invariant ones and the format is "#,0.00" whatever the machine's culture.
                         Colu.EntireColumn.NumberFormat = "#" & s_separadorMiles & "0" & s_separadorDecimal & "00" '"#,##0.00"
                     End If
                 End If
@@ -225,7 +227,7 @@ Public Class DocumentosEmitidos
                         col_let = s_col_let & l_caracter
                         ' Letters are recomputed per row the same way as for the headers, so each
                         ' value lands under its header.
-                        .Cells(i_final_row, col_let) = IIf(IsDBNull(fila.ToString), "", fila.Cells(columna.Index).Value)
+                        .Cells(i_final_row, col_let) = IIf(IsDBNull(fila.Cells(columna.Index).Value), "", fila.Cells(columna.Index).Value)
                     End If
                 Next
                 'Se dibujan los bordes de cada celda con datos.

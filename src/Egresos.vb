@@ -387,10 +387,10 @@ Public Class Egresos
             Dim columna As Char
             Dim numero As Byte = 64
             Dim valor As Integer
-            ' Both separators come from the current culture. For example, "." as decimal and ","
-            ' as group give the format "#,0.00".
-            Dim coma As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-            Dim separador As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberGroupSeparator
+            ' NumberFormat takes Excel's invariant codes, so both separators are the invariant
+            ' ones: "." as decimal and "," as group give the format "#,0.00".
+            Dim coma As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberDecimalSeparator
+            Dim separador As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberGroupSeparator
             Dim indice As String = ""
             Dim indice2 As String = ""
             Dim numero2 As Byte = 64
@@ -452,7 +452,7 @@ Public Class Egresos
                             columna = Chr(numero)
                         End If
                         indice = indice2 & columna
-                        .Cells(valor, indice) = IIf(IsDBNull(LasFilas.ToString), "", LasFilas.Cells(ColumnasVisibles.Index).Value)
+                        .Cells(valor, indice) = IIf(IsDBNull(LasFilas.Cells(ColumnasVisibles.Index).Value), "", LasFilas.Cells(ColumnasVisibles.Index).Value)
                     End If
                 Next
                 With .Range("A" & valor.ToString, indice & valor.ToString)

@@ -37,10 +37,12 @@ Public Class EstudiantesyApoderados
     End Sub
     Public Sub buscarestudiante()
         Try
-            ' Only Txtbuscar is sent as the filter. The other two search boxes only start the
-            ' search on Enter.
+            ' The paternal surname box is the main filter; the maternal surname and the names
+            ' narrow it when typed.
             Dim args As New Dictionary(Of String, String) From {
-                {"filtro", Txtbuscar.Text}
+                {"filtro", Txtbuscar.Text},
+                {"materno", TxtBuscaMaterno.Text},
+                {"nombre", TxtBuscaNombre.Text}
             }
             Dim resultado As Newtonsoft.Json.Linq.JObject = ApiClient.GetSync("clientes.buscar", args)
             ' When success is not "true", the grid keeps its previous rows.
@@ -126,13 +128,14 @@ Public Class EstudiantesyApoderados
     End Sub
 
     Private Sub DgvClientes_SelectionChanged_1(sender As Object, e As EventArgs) Handles DgvClientes.SelectionChanged
+        ' A search with no rows leaves no row to read nor a student to look up.
+        If DgvClientes.CurrentRow Is Nothing Then Exit Sub
         Try
             If DgvClientes.CurrentCell.Selected = True Then
                 DgvClientes.CurrentRow.Selected = True
             End If
             ' Reads cells by position, assuming columns 0, 1 and 2 are the ID, the names and the
-            ' surnames. If the grid has no current row, this throws and the Catch shows the
-            ' message instead.
+            ' surnames.
             Dim DNI As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(0).Value
             Dim CLIENT1 As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(1).Value
             Dim CLIENT2 As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(2).Value

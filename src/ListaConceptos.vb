@@ -51,6 +51,8 @@ Public Class ListaConceptos
     End Sub
 
     Private Sub BtnAgregar_Click_1(sender As Object, e As EventArgs) Handles BtnAgregar.Click
+        ' With no row shown, the boxes hold nothing or an earlier selection.
+        If DgvClientes.CurrentRow Is Nothing Then Exit Sub
         Dim exist As Boolean = False
 
         For Each fRow As DataGridViewRow In EmisiondeComprobante.DgvConceptos.Rows
@@ -73,7 +75,7 @@ Public Class ListaConceptos
             Dim imp = (cant * prec)
             EmisiondeComprobante.DgvConceptos.Rows.Add(TextBox1.Text, TextBox2.Text, cant, prec, imp)
         End If
-        ' The window closes whether or not the line was added.
+        ' With a row chosen, the window closes whether or not the line was added.
         Me.Close()
     End Sub
     Private Sub DgvClientes_SelectionChanged_1(sender As Object, e As EventArgs) Handles DgvClientes.SelectionChanged

@@ -39,7 +39,9 @@ Public Class ListadeEstudiantes
         Try
             ' The filter arrives uppercase because the box forces upper casing.
             Dim parametros As New Dictionary(Of String, String) From {
-                {"filtro", Txtbuscar.Text}
+                {"filtro", Txtbuscar.Text},
+                {"materno", TxtBuscaMaterno.Text},
+                {"nombre", TxtBuscaNombre.Text}
             }
             Dim resp = ApiClient.GetSync("clientes.buscar", parametros)
             If resp("success").ToString().ToLower() = "true" Then
@@ -60,6 +62,9 @@ Public Class ListadeEstudiantes
     End Sub
 
     Public Sub buscarapoderado1()
+        ' A failed lookup must not leave the previous student's guardian.
+        TxtDniApode.Text = ""
+        TxtNombreApodera.Text = ""
         Try
             Dim parametros As New Dictionary(Of String, String) From {
                 {"dni_apoderado", TextBoxApoderado.Text}

@@ -8,7 +8,7 @@ Public Class Login
         If Not Conexion.UsuarioRegistrado(TxtDni.Text) Then
             MsgBox("El usuario con el DNI " & TxtDni.Text & " no está registrado, verifique.", MsgBoxStyle.Critical, "Verifique..!!")
             TxtDni.Focus()
-        ElseIf Conexion.Contrasena(TxtDni.Text) <> TxtClave.Text Then
+        ElseIf Not Conexion.Contrasena(TxtDni.Text, TxtClave.Text) Then
             MsgBox("La contraseña no es correcta, verifique.", MsgBoxStyle.Critical, "Verifique..!!")
             TxtClave.Clear()
             TxtClave.Focus()

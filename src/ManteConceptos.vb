@@ -37,12 +37,11 @@ Public Class ManteConceptos
         DgvConceptos.Columns(2).HeaderText = "DESCRIPCION"
         DgvConceptos.Columns(3).HeaderText = "IMPORTE"
 
-        ' Example: at a width of 569 this gives 46, 46, 398 and 119, which is 609 in total and
-        ' wider than the grid.
+        ' Example: at a width of 569 this gives 46, 46, 398 and 68, which is 558 in total.
         DgvConceptos.Columns(0).Width = DgvConceptos.Width * 0.08
         DgvConceptos.Columns(1).Width = DgvConceptos.Width * 0.08
         DgvConceptos.Columns(2).Width = DgvConceptos.Width * 0.7
-        DgvConceptos.Columns(3).Width = DgvConceptos.Width * 0.21
+        DgvConceptos.Columns(3).Width = DgvConceptos.Width * 0.12
 
     End Sub
 
@@ -85,8 +84,9 @@ Public Class ManteConceptos
 
     Private Sub BtnModificar_Click_1(sender As Object, e As EventArgs) Handles BtnModificar.Click
 
-        ' TextBox2 is filled by a grid click, so an empty box means no row was picked.
-        If TextBox2.Text = "" Then
+        ' txtid is filled only by a grid click, so an empty one means no row was picked (Nuevo
+        ' clears it but leaves an inserted concept in the boxes).
+        If txtid.Text = "" Or TextBox2.Text = "" Then
             MsgBox("Debe seleccionar el concepto a modificar", MsgBoxStyle.Critical)
         Else
             TextBox1.ReadOnly = True

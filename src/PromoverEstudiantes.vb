@@ -83,6 +83,7 @@ Public Class PromoverEstudiantes
             Exit Sub
         End If
 
+        Dim promovidos As Integer = 0
         For Each fila As DataGridViewRow In DgEstudiantes.Rows
             Dim imprimir As Boolean = True
             ' The checkbox column is compared with True, so a cell the user never touched, whose
@@ -109,9 +110,18 @@ Public Class PromoverEstudiantes
 
                 ' Call API
                 Dim response = ApiClient.PostSync("estudiantes.promover", requestData)
+                If response("success").ToString().ToLower() = "true" Then
+                    promovidos += 1
+                Else
+                    MsgBox("No se pudo promover al alumno " & noms & ": " & ApiClient.GetStringValue(response, "message"), MsgBoxStyle.Critical)
+                End If
             End If
         Next
-        MsgBox("Los estudiantes seleccionados fueron promovidos correctamente.")
+        If promovidos > 0 Then
+            MsgBox("Los estudiantes seleccionados fueron promovidos correctamente.")
+        Else
+            MsgBox("No se promovió ningún estudiante, verifique.", MsgBoxStyle.Critical)
+        End If
     End Sub
 
     Private Sub CbGrado_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbGrado.SelectedIndexChanged

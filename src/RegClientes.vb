@@ -52,6 +52,8 @@ Public Class RegClientes
     Private Sub BtnNuevo_Click(sender As System.Object, e As System.EventArgs) Handles BtnNuevo.Click
         limpiar()
         BtnNuevo.Enabled = False
+        ' A typed DNI is not yet registered: Modificar waits for a grid click.
+        BtnModificar.Enabled = False
         btnRegistrar.Enabled = True
         btnRegistrar.Text = "Registrar"
         txtdni.Enabled = True
@@ -66,8 +68,6 @@ Public Class RegClientes
     End Sub
 
     Private Sub Btnregistrar_Click(sender As System.Object, e As System.EventArgs) Handles btnRegistrar.Click
-        BtnNuevo.Enabled = True
-        btnRegistrar.Enabled = False
         ' Bloque de registrar 
         If btnRegistrar.Text = "Registrar" Then
 
@@ -102,8 +102,11 @@ Public Class RegClientes
                             MsgBox("No se pudo registrar el usuario.", MsgBoxStyle.Critical)
                         End If
 
-                        ' The list is reloaded whether the insert succeeded or not.
+                        ' The list is reloaded whether the insert succeeded or not. A refused or
+                        ' incomplete entry above leaves the buttons as they were, to correct it.
                         Mostrardatos()
+                        BtnNuevo.Enabled = True
+                        btnRegistrar.Enabled = False
                         txtdni.Clear()
                         txtnombres.Clear()
                         txtapellidos.Clear()
@@ -158,6 +161,7 @@ Public Class RegClientes
 
     Private Sub BtnCancelar_Click(sender As System.Object, e As System.EventArgs) Handles BtnCancelar.Click
         BtnNuevo.Enabled = True
+        BtnModificar.Enabled = True
         btnRegistrar.Enabled = False
         txtdni.Enabled = False
 
@@ -200,6 +204,7 @@ Public Class RegClientes
         txtapellidos.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(3).Value
         txttelefono.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(4).Value
         txtdireccion.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(5).Value
+        BtnModificar.Enabled = True
     End Sub
     Sub limpiar()
         txtdni.Clear()

@@ -51,6 +51,8 @@ Public Class RegistrodeEstudiantes
 
         Limpiar()
         BtnNuevo.Enabled = False
+        ' A typed DNI is not yet registered: Modificar waits for a grid click.
+        BtnModificar.Enabled = False
         BtnGuardar.Enabled = True
         BtnGuardar.Text = "Guardar"
         TxtDni.Enabled = True
@@ -189,6 +191,7 @@ Public Class RegistrodeEstudiantes
         TxtNombres.Text = DgvClientes.Rows(e.RowIndex).Cells(2).Value.ToString()
         TxtApellidos.Text = DgvClientes.Rows(e.RowIndex).Cells(3).Value.ToString()
         TxtCelular.Text = DgvClientes.Rows(e.RowIndex).Cells(4).Value.ToString()
+        BtnModificar.Enabled = True
     End Sub
 
     Private Sub TxtBuscar_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtBuscar.TextChanged

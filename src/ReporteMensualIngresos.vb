@@ -158,8 +158,8 @@ Public Class ReporteMensualIngresos
 
             ' 64 is the code just before "A", so the first increment gives column A.
             Dim numColEnLetra As Integer = 64
-            Dim separadorDecimal As String = Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-            Dim separadorMiles As String = Application.CurrentCulture.NumberFormat.NumberGroupSeparator
+            Dim separadorDecimal As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberDecimalSeparator
+            Dim separadorMiles As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberGroupSeparator
             Dim columnaEnLetra As String = ""                   'iniacisaliza la columna con vacio
             Dim prefijoLetra As String = ""
             Dim numColEnLetraPref As Integer = 64
@@ -201,8 +201,8 @@ Public Class ReporteMensualIngresos
                         'momento de exportar los valores, dejando el Excel a una familiaridad del GRID.
                         If col.ValueType Is GetType(System.Decimal) OrElse col.ValueType Is GetType(System.Double) Then
 
-                            ' The format is built from the current culture's separators. With ","
-                            ' and "." it becomes "#,0.00".
+                            ' NumberFormat takes Excel's invariant codes, so the separators are the
+                            ' invariant ones and the format is "#,0.00" whatever the culture.
                             .EntireColumn.NumberFormat = "#" + separadorMiles + "0" + separadorDecimal + "00"
 
                         End If
@@ -258,7 +258,7 @@ Public Class ReporteMensualIngresos
 
                         ' Establecemos la celda que se va escribir 
                         'Aquí se escribe el valor de las celdas ya sean normales o numéricas.
-                        hoja.Cells(filaGrillaF, columnaEnCeldas) = IIf(IsDBNull(row.ToString), "", row.Cells(col.Index).Value)
+                        hoja.Cells(filaGrillaF, columnaEnCeldas) = IIf(IsDBNull(row.Cells(col.Index).Value), "", row.Cells(col.Index).Value)
 
                     End If
 

@@ -20,11 +20,12 @@ Public Class cambioPassword
     End Sub
 
     Private Sub btnCambiar_Click_1(sender As Object, e As EventArgs) Handles btnCambiar.Click
-        If txtcontraAnterior.Text = Conexion.PassLogueado Then
+        If Conexion.Contrasena(Label2.Text, txtcontraAnterior.Text) Then
             If txtcontraNueva.Text = txtcontraNueva2.Text Then
                 Try
                     Dim payload As New Dictionary(Of String, String) From {
                         {"dni_user", Label2.Text},
+                        {"clave_anterior", txtcontraAnterior.Text},
                         {"nueva_clave", txtcontraNueva2.Text}
                     }
                     Dim result As JObject = ApiClient.PostSync("auth.cambiar_password", payload)

@@ -256,8 +256,8 @@ Public Class reportedeconceptos
         Dim rango As Microsoft.Office.Interop.Excel.Range
         Dim NomColumna As String
         Dim NomFila As Integer
-        Dim ValorCelda As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberDecimalSeparator
-        Dim ValorCeldaMiles As String = System.Windows.Forms.Application.CurrentCulture.NumberFormat.NumberGroupSeparator
+        Dim ValorCelda As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberDecimalSeparator
+        Dim ValorCeldaMiles As String = System.Globalization.CultureInfo.InvariantCulture.NumberFormat.NumberGroupSeparator
         Dim NomNomColumnaCelda As String = ""
         Dim SegundaLetra As String = ""
         Dim SegundaLetra1 As String
@@ -327,9 +327,9 @@ Public Class reportedeconceptos
                 rango.EntireColumn.Font.Size = 8 'Damos formato a la letra
 
                 If dtg.ValueType Is GetType(System.Decimal) OrElse dtg.ValueType Is GetType(System.Double) Then
-                    ' The format is built from the current culture's separators. With "," for
-                    ' thousands and "." for decimals it becomes "#,0.00". Only Decimal or Double
-                    ' columns get it, and it applies to the whole sheet column.
+                    ' NumberFormat takes Excel's invariant codes, so the separators are the
+                    ' invariant ones and the format is "#,0.00" whatever the machine's culture. Only
+                    ' Decimal or Double columns get it, and it applies to the whole sheet column.
                     rango.EntireColumn.NumberFormat = "#" & ValorCeldaMiles & "0" & ValorCelda & "00"
                 End If
             End If
@@ -377,7 +377,7 @@ Public Class reportedeconceptos
                     NomNomColumnaCelda = SegundaLetra & NomColumna
 
                     'Si el contenido de la celda es DBNull se pasa una cadena vacía
-                    hoja_trabajo.Cells(conta_filas_exportadas, NomNomColumnaCelda) = IIf(IsDBNull(dgr.ToString), "", dgr.Cells(dtg.Index).Value)
+                    hoja_trabajo.Cells(conta_filas_exportadas, NomNomColumnaCelda) = IIf(IsDBNull(dgr.Cells(dtg.Index).Value), "", dgr.Cells(dtg.Index).Value)
                 End If
             Next
 

@@ -130,10 +130,13 @@ Module ApiServer
             Case "auth.login", "auth.clave"
                 Dim u = Buscar("usuarios", "dni", P_("dni_user"))
                 If u Is Nothing Then Return Falla("Usuario no registrado")
-                Return Ok(If(accion = "auth.clave", New JObject From {{"clave", u("clave")}}, u))
+                ' The password is checked here and never sent back.
+                If accion = "auth.clave" Then Return If(CStr(u("clave")) = P_("clave"), Ok(), Falla("La contraseña no es correcta"))
+                Return Ok(New JObject(u.Properties().Where(Function(c) c.Name <> "clave")))
             Case "auth.cambiar_password"
                 Dim u = Buscar("usuarios", "dni", P_("dni_user"))
                 If u Is Nothing Then Return Falla("Usuario no registrado")
+                If CStr(u("clave")) <> P_("clave_anterior") Then Return Falla("La contraseña anterior no es correcta.")
                 u("clave") = P_("nueva_clave")
 
             Case "configuracion.obtener_impresion"
@@ -163,7 +166,8 @@ Module ApiServer
                 If p("termino") IsNot Nothing Then
                     Return Ok(New JArray(Tabla("clientes").Where(Function(r) Contiene(r, P_("termino"), "dni_cliente", "nombre_cliente", "apellidos"))))
                 End If
-                Return Ok(Filas(Tabla("clientes").Where(Function(r) Contiene(r, P_("filtro"), "dni_cliente", "nombre_cliente", "apellidos")), "dni_cliente", "nombre_cliente", "apellidos"))
+                Return Ok(Filas(Tabla("clientes").Where(Function(r) Contiene(r, P_("filtro"), "dni_cliente", "nombre_cliente", "apellidos") AndAlso
+                    Contiene(r, P_("materno"), "apellidos") AndAlso Contiene(r, P_("nombre"), "nombre_cliente")), "dni_cliente", "nombre_cliente", "apellidos"))
             Case "clientes.listar_estudiantes"
                 Return Ok(Filas(Tabla("clientes"), "dni_cliente", "nombre_cliente", "apellidos"))
             Case "clientes.buscar_apoderado"

@@ -61,6 +61,11 @@ Namespace Microsoft.Office.Interop.Excel
             End Set
         End Property
 
+        ''' <summary>Ends the application: its window, if any, closes.</summary>
+        Public Sub Quit()
+            If ventana IsNot Nothing Then ventana.Close()
+        End Sub
+
         ''' <summary>Draws the active sheet anew in the window, when the window is shown.</summary>
         Friend Sub Mostrar()
             If Not Visible OrElse HojaActiva Is Nothing Then Return

@@ -22,6 +22,7 @@ Public Class ComprobanteTests
     Public Sub ComprobanteSeGuardaImprimeYElSiguienteTraeAlApoderado()
         Ingresar()
         Conexion.InsertarPersona("41000001", "JUAN", "QUISPE MAMANI", "999")
+        Conexion.InsertarPersona("41000004", "TERESA", "QUISPE MAMANI", "999")
         Concepto("101", "PENSION MARZO", "150.50")
         Concepto("102", "CARNET", "5")
         Dim antes = PdfsImpresos().Count
@@ -29,11 +30,16 @@ Public Class ComprobanteTests
         Ejecutar(Sub()
                      Dim emision = Formas.EmisiondeComprobante
                      emision.Show()
+                     Dim hallados As List(Of String) = Nothing
                      AlAbrir(Of ListadeEstudiantes)(Sub(lista)
-                                                        Elegir(lista.DgvClientes, 0, "41000001")
+                                                        ' The names box narrows the search.
+                                                        lista.TxtBuscaNombre.Text = "JUAN"
+                                                        Tecla(lista.TxtBuscaNombre, Keys.Enter)
+                                                        hallados = lista.DgvClientes.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToList()
                                                         lista.BtnAgregar.PerformClick()
                                                     End Sub)
                      emision.BtnBuscarEstudiante.PerformClick()
+                     Assert.Equal({"41000001"}, hallados)
                      Assert.Equal("QUISPE MAMANI JUAN", emision.TxtNombreestudiante.Text)
                      emision.TxtGrado.Text = "PRIMERO A"
                      emision.TxtDniApodeX.Text = "42000001"
@@ -76,6 +82,13 @@ Public Class ComprobanteTests
         Ejecutar(Sub()
                      Dim emision = Formas.EmisiondeComprobante
                      emision.Show()
+                     ' Agregar with a search that shows no concept adds nothing.
+                     Dim lista = Formas.ListaConceptos
+                     lista.Show()
+                     lista.Txtbuscar.Text = "NINGUNO"
+                     lista.BtnAgregar.PerformClick()
+                     lista.Close()
+                     Assert.Equal(0, emision.DgvConceptos.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
                      emision.TxtDniEstudiante.Text = "41000002"
                      emision.TxtNombreestudiante.Text = "ROJAS ANA"
                      emision.TxtDniApodeX.Text = "42000002"
@@ -107,6 +120,7 @@ Public Class ComprobanteTests
                      emision.Close()
                  End Sub)
         Assert.True(Conexion.PersonaRegistrada("41000003"))
+        Assert.Equal("El DNI 41000003 ya está registrado", Conexion.InsertarPersona("41000003", "ROSA", "HUAMAN", "987"))
     End Sub
 
     <Fact>

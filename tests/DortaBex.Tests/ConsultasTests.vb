@@ -109,6 +109,10 @@ Public Class ConsultasTests
                      Assert.Equal("ELSA PAZ MORI", lista.TxtNombreApodera.Text)
                      Elegir(lista.DgvClientes, 0, "50000006")
                      Assert.Equal("", lista.TxtDniApode.Text)
+                     ' The names box narrows the search.
+                     lista.TxtBuscaNombre.Text = "NORA"
+                     Tecla(lista.TxtBuscaNombre, Keys.Enter)
+                     Assert.Equal({"50000006"}, lista.DgvClientes.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
                      lista.Close()
                  End Sub)
         Assert.Equal("La persona seleccionada no tiene apoderado, debe registrarlo, verifique.", Mensajes.Last())
@@ -117,6 +121,9 @@ Public Class ConsultasTests
     <Fact>
     Public Sub CambioDePasswordPideLaAnteriorYDosIgualesTerminaElProgramaYLaSiguienteEntradaLaUsa()
         Ingresar()
+        ' The service itself refuses a change that does not bring the current password.
+        Assert.False(ApiClient.GetBoolValue(ApiClient.PostSync("auth.cambiar_password", New Dictionary(Of String, String) From {
+            {"dni_user", "70000001"}, {"clave_anterior", "9999"}, {"nueva_clave", "abcd"}}), "success"))
         Mensajes.Clear()
         Dim principal As Principal = Nothing
         Dim lazos = LazosTerminados
@@ -156,7 +163,7 @@ Public Class ConsultasTests
                          Formas.Principal.Close()
                      End Sub)
         Finally
-            ApiClient.PostSync("auth.cambiar_password", New Dictionary(Of String, String) From {{"dni_user", "70000001"}, {"nueva_clave", "1234"}})
+            ApiClient.PostSync("auth.cambiar_password", New Dictionary(Of String, String) From {{"dni_user", "70000001"}, {"clave_anterior", "abcd"}, {"nueva_clave", "1234"}})
             ' The program has ended: the next test starts with a new dialog, as a new start would.
             Ejecutar(Sub() Formas.cambioPassword = Nothing)
         End Try

@@ -29,6 +29,7 @@ Public Class DuplicadoTests
         Dim ticket = Tickets(antes, 1).Single()
         Assert.Contains("COMPROBANTE DUPLICADO..!!", ticket)
         Assert.Contains("PENSION ABRIL", ticket)
+        Assert.Contains("AGENDA", ticket)
         Assert.Contains("CIENTO CINCUENTA SOLES", ticket)
     End Sub
 

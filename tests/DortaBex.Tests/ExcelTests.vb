@@ -59,8 +59,18 @@ Public Class ExcelTests
                      reporte.Show()
                      reporte.CBanios.SelectedItem = Date.Today.Year.ToString()
                      reporte.Button1.PerformClick()
-                     reporte.Button5.PerformClick()
-                     VerHoja(reporte.DataGridView1, "INSTITUCION EDUCATIVA MODELO", "#,0.00")
+                     ' On a machine with decimal commas the amounts show as that machine writes them.
+                     Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+                     Dim culturaAplicacion = Application.CurrentCulture
+                     Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+                     Application.CurrentCulture = Threading.Thread.CurrentThread.CurrentCulture
+                     Try
+                         reporte.Button5.PerformClick()
+                         VerHoja(reporte.DataGridView1, "INSTITUCION EDUCATIVA MODELO", "#,0.00")
+                     Finally
+                         Threading.Thread.CurrentThread.CurrentCulture = cultura
+                         Application.CurrentCulture = culturaAplicacion
+                     End Try
                      reporte.Close()
                  End Sub)
     End Sub

@@ -1,3 +1,5 @@
+Imports DortaBex
+
 Public Class IngresoTests
 
     <Fact>
@@ -37,5 +39,9 @@ Public Class IngresoTests
                      login.Close()
                  End Sub)
         Assert.Equal({"La contraseña no es correcta, verifique.", "El usuario con el DNI 99999999 no está registrado, verifique."}, Mensajes)
+        ' Knowing a DNI is not enough to read its password.
+        For Each accion In {"auth.login", "auth.clave"}
+            Assert.DoesNotContain("1234", ApiClient.GetSync(accion, New Dictionary(Of String, String) From {{"dni_user", "70000001"}}).ToString())
+        Next
     End Sub
 End Class

@@ -27,6 +27,9 @@ Public Class RegistrosTests
                      mante.TextBox3.Text = "12.5"
                      mante.BtnGuardar.PerformClick()
                      Assert.Contains("BIBLIOTECA", Columna(mante.DgvConceptos, 2))
+                     ' The boxes still show the new concept, but no row was picked.
+                     mante.BtnModificar.PerformClick()
+                     Assert.False(mante.BtnGuardar.Enabled)
 
                      ClicCelda(mante.DgvConceptos, Fila(mante.DgvConceptos, 1, codigo), 2)
                      mante.BtnModificar.PerformClick()
@@ -44,7 +47,7 @@ Public Class RegistrosTests
                      mante.Close()
                  End Sub)
         Assert.Equal("Debe ingresar el costo del concepto", Mensajes(0))
-        Assert.Equal({"Concepto registrado correctamente", "El registro fue actualizado"}, Mensajes.Skip(1).Take(2))
+        Assert.Equal({"Concepto registrado correctamente", "Debe seleccionar el concepto a modificar", "El registro fue actualizado"}, Mensajes.Skip(1).Take(3))
         Assert.Contains("ya esta registrado", Mensajes.Last())
     End Sub
 
@@ -55,16 +58,26 @@ Public Class RegistrosTests
         Ejecutar(Sub()
                      Dim reg = Formas.RegClientes
                      reg.Show()
-                     For i = 1 To 2
-                         reg.BtnNuevo.PerformClick()
-                         reg.txtdni.Text = "49000001"
-                         reg.txtnombres.Text = "CARLOS"
-                         reg.txtapellidos.Text = "MENDOZA RUIZ"
-                         reg.txttelefono.Text = "955"
-                         reg.btnRegistrar.PerformClick()
-                     Next
+                     ' A missing surname and a DNI already held are told, and the entry can be corrected.
+                     reg.BtnNuevo.PerformClick()
+                     reg.txtdni.Text = "49000001"
+                     reg.txtnombres.Text = "CARLOS"
+                     reg.btnRegistrar.PerformClick()
+                     reg.txtapellidos.Text = "MENDOZA RUIZ"
+                     reg.txttelefono.Text = "955"
+                     reg.btnRegistrar.PerformClick()
+                     reg.BtnNuevo.PerformClick()
+                     reg.txtdni.Text = "49000001"
+                     reg.txtnombres.Text = "CARLA"
+                     reg.txtapellidos.Text = "MENDOZA RUIZ"
+                     reg.btnRegistrar.PerformClick()
+                     reg.txtdni.Text = "49000004"
+                     reg.btnRegistrar.PerformClick()
                      Dim f = Fila(reg.DgvClientes, 1, "49000001")
                      ClicCelda(reg.DgvClientes, f, 2)
+                     ' Cancelar leaves Modificar usable.
+                     reg.BtnModificar.PerformClick()
+                     reg.BtnCancelar.PerformClick()
                      reg.BtnModificar.PerformClick()
                      reg.txtnombres.Text = "CARLOS ALBERTO"
                      reg.txttelefono.Text = "966"
@@ -74,7 +87,8 @@ Public Class RegistrosTests
                      Assert.Equal("966", reg.DgvClientes.Rows(f).Cells(4).Value)
                      reg.Close()
                  End Sub)
-        Assert.Equal({"El Usuario: 49000001 fue registrado correctamente", "El Usuario con el DNI 49000001 ya esta registrado, VERIFIQUE", "El registro fue actualizado"}, Mensajes)
+        Assert.Equal({"No se puede insertar existen campos vacios", "El Usuario: 49000001 fue registrado correctamente", "El Usuario con el DNI 49000001 ya esta registrado, VERIFIQUE",
+                      "El Usuario: 49000004 fue registrado correctamente", "El registro fue actualizado"}, Mensajes)
     End Sub
 
     <Fact>
@@ -136,7 +150,7 @@ Public Class RegistrosTests
                      prom.Close()
                  End Sub)
         Assert.Equal({"Los estudiantes seleccionados fueron promovidos correctamente.", "El alumno SOTO LUNA PEDRO ya esta matriculado en el año lectivo 2025, VERIFIQUE",
-                      "Los estudiantes seleccionados fueron promovidos correctamente."}, Mensajes)
+                      "No se promovió ningún estudiante, verifique."}, Mensajes)
     End Sub
 
     <Fact>
