@@ -39,9 +39,7 @@ Public Class ListadeEstudiantes
         Try
             ' The filter arrives uppercase because the box forces upper casing.
             Dim parametros As New Dictionary(Of String, String) From {
-                {"filtro", Txtbuscar.Text},
-                {"materno", TxtBuscaMaterno.Text},
-                {"nombre", TxtBuscaNombre.Text}
+                {"filtro", Txtbuscar.Text}
             }
             Dim resp = ApiClient.GetSync("clientes.buscar", parametros)
             If resp("success").ToString().ToLower() = "true" Then

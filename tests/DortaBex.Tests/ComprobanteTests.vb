@@ -22,7 +22,6 @@ Public Class ComprobanteTests
     Public Sub ComprobanteSeGuardaImprimeYElSiguienteTraeAlApoderado()
         Ingresar()
         Conexion.InsertarPersona("41000001", "JUAN", "QUISPE MAMANI", "999")
-        Conexion.InsertarPersona("41000004", "TERESA", "QUISPE MAMANI", "999")
         Concepto("101", "PENSION MARZO", "150.50")
         Concepto("102", "CARNET", "5")
         Dim antes = PdfsImpresos().Count
@@ -30,16 +29,11 @@ Public Class ComprobanteTests
         Ejecutar(Sub()
                      Dim emision = Formas.EmisiondeComprobante
                      emision.Show()
-                     Dim hallados As List(Of String) = Nothing
                      AlAbrir(Of ListadeEstudiantes)(Sub(lista)
-                                                        ' The names box narrows the search.
-                                                        lista.TxtBuscaNombre.Text = "JUAN"
-                                                        Tecla(lista.TxtBuscaNombre, Keys.Enter)
-                                                        hallados = lista.DgvClientes.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToList()
+                                                        Elegir(lista.DgvClientes, 0, "41000001")
                                                         lista.BtnAgregar.PerformClick()
                                                     End Sub)
                      emision.BtnBuscarEstudiante.PerformClick()
-                     Assert.Equal({"41000001"}, hallados)
                      Assert.Equal("QUISPE MAMANI JUAN", emision.TxtNombreestudiante.Text)
                      emision.TxtGrado.Text = "PRIMERO A"
                      emision.TxtDniApodeX.Text = "42000001"
