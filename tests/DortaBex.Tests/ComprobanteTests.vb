@@ -18,6 +18,14 @@ Public Class ComprobanteTests
         emision.BtnAgregarConcepto.PerformClick()
     End Sub
 
+    Private Shared Sub BuscarEstudiante(emision As EmisiondeComprobante, dni As String)
+        AlAbrir(Of ListadeEstudiantes)(Sub(lista)
+                                           Elegir(lista.DgvClientes, 0, dni)
+                                           lista.BtnAgregar.PerformClick()
+                                       End Sub)
+        emision.BtnBuscarEstudiante.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ComprobanteSeGuardaImprimeYElSiguienteTraeAlApoderado()
         Ingresar()
@@ -29,11 +37,7 @@ Public Class ComprobanteTests
         Ejecutar(Sub()
                      Dim emision = Formas.EmisiondeComprobante
                      emision.Show()
-                     AlAbrir(Of ListadeEstudiantes)(Sub(lista)
-                                                        Elegir(lista.DgvClientes, 0, "41000001")
-                                                        lista.BtnAgregar.PerformClick()
-                                                    End Sub)
-                     emision.BtnBuscarEstudiante.PerformClick()
+                     BuscarEstudiante(emision, "41000001")
                      Assert.Equal("QUISPE MAMANI JUAN", emision.TxtNombreestudiante.Text)
                      emision.TxtGrado.Text = "PRIMERO A"
                      emision.TxtDniApodeX.Text = "42000001"
@@ -56,11 +60,7 @@ Public Class ComprobanteTests
         ' The next receipt for that student takes the payer of this one as the guardian.
         Ejecutar(Sub()
                      Dim emision = Formas.EmisiondeComprobante
-                     AlAbrir(Of ListadeEstudiantes)(Sub(lista)
-                                                        Elegir(lista.DgvClientes, 0, "41000001")
-                                                        lista.BtnAgregar.PerformClick()
-                                                    End Sub)
-                     emision.BtnBuscarEstudiante.PerformClick()
+                     BuscarEstudiante(emision, "41000001")
                      Assert.Equal("42000001", emision.TxtDniApodeX.Text)
                      Assert.Equal("RAMOS LUIS", emision.TxtNombreApoderaX.Text.Trim())
                      emision.Close()

@@ -60,6 +60,7 @@ Public Class ExcelTests
                      reporte.CBanios.SelectedItem = Date.Today.Year.ToString()
                      reporte.Button1.PerformClick()
                      ' On a machine with decimal commas the amounts show as that machine writes them.
+                     ' Mono keeps Application.CurrentCulture apart from the thread's, so both are set.
                      Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
                      Dim culturaAplicacion = Application.CurrentCulture
                      Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
