@@ -101,13 +101,13 @@ Public Class ManteConceptos
     End Sub
 
     Private Sub BtnGuardar_Click(sender As Object, e As EventArgs) Handles BtnGuardar.Click
-        Dim date_ As DateTime
+        Dim fecha_registro As DateTime
 
         ' Obtener fecha y hora actual
-        date_ = DateTime.Now
+        fecha_registro = DateTime.Now
 
         ' Formatear a string
-        Dim date__ As String = Format(date_, "yyyy-MM-dd HH:mm:ss")
+        Dim fregistro As String = Format(fecha_registro, "yyyy-MM-dd HH:mm:ss")
 
         ' The button caption selects the action: "Guardar" inserts and "Actualizar" updates. An
         ' insert never changes the caption, so the update block below cannot run in the same
@@ -129,7 +129,7 @@ Public Class ManteConceptos
                             {"cod_producto", TextBox1.Text},
                             {"nombre_prod", TextBox2.Text},
                             {"precio_prod", TextBox3.Text},
-                            {"fechaderegistro", date__},
+                            {"fechaderegistro", fregistro},
                             {"usuarioreg", Conexion.DniLogueado}
                         }
                         ' The payload keys must match what the service expects for
@@ -172,7 +172,7 @@ Public Class ManteConceptos
                     {"cod_producto", TextBox1.Text},
                     {"nombre_prod", TextBox2.Text},
                     {"precio_prod", TextBox3.Text},
-                    {"fechaderegistro", date__},
+                    {"fechaderegistro", fregistro},
                     {"usuarioreg", Conexion.DniLogueado}
                 }
                 Dim respU As JObject = ApiClient.PostSync("productos.actualizar", dataUpdate)
