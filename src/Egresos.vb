@@ -1,6 +1,5 @@
 Option Strict Off
 
-Imports DortaBex.Util
 Imports System.Data
 
 Imports Excel = Microsoft.Office.Interop.Excel
@@ -313,19 +312,18 @@ Public Class Egresos
             HojaTrabajo = LibroTrabajo.Worksheets.Add()
             Dim i As Integer
             Dim j As Integer
-            Dim Fila As Integer
-            Dim Columnas As Integer
-            ' Fila holds the column count and Columnas the row count. Headers go in row 1 and data
-            ' from row 2.
-            Fila = ElGrid.ColumnCount
-            Columnas = ElGrid.RowCount
-            For i = 1 To Fila
+            Dim TotalColumnas As Integer
+            Dim TotalFilas As Integer
+            ' Headers go in row 1 and data from row 2.
+            TotalColumnas = ElGrid.ColumnCount
+            TotalFilas = ElGrid.RowCount
+            For i = 1 To TotalColumnas
                 'Llenamos los titulos de columnas
                 HojaTrabajo.Cells(1, i) = ElGrid.Columns(i - 1).HeaderText.ToString
             Next
-            For i = 0 To Columnas - 1
+            For i = 0 To TotalFilas - 1
                 'Llenamos las filas
-                For j = 0 To Fila - 1
+                For j = 0 To TotalColumnas - 1
                     HojaTrabajo.Cells(i + 2, j + 1) = ElGrid.Rows(i).Cells(j).Value
                 Next
             Next
