@@ -49,7 +49,7 @@ Partial Class FormAnularcomprobante
         Me.GroupPanel1 = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me.Txtobservacion = New System.Windows.Forms.TextBox()
         Me.DgvConceptos = New DevComponents.DotNetBar.Controls.DataGridViewX()
-        Me.BtnImprimir = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnAnular = New DevComponents.DotNetBar.ButtonX()
         Me.GroupBox1.SuspendLayout()
         Me.GroupPanel1.SuspendLayout()
         CType(Me.DgvConceptos, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -318,22 +318,22 @@ Partial Class FormAnularcomprobante
         Me.DgvConceptos.RowTemplate.Height = 24
         Me.DgvConceptos.Size = New System.Drawing.Size(489, 131)
         Me.DgvConceptos.TabIndex = 37
-        'BtnImprimir
-        Me.BtnImprimir.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.BtnImprimir.Location = New System.Drawing.Point(354, 50)
-        Me.BtnImprimir.Name = "BtnImprimir"
-        Me.BtnImprimir.Size = New System.Drawing.Size(167, 66)
-        Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.OfficeMobile2014
-        Me.BtnImprimir.Symbol = ChrW(&HF02F)
-        Me.BtnImprimir.SymbolColor = System.Drawing.Color.Red
-        Me.BtnImprimir.TabIndex = 37
-        Me.BtnImprimir.Text = "ANULAR COMPROBANTE"
+        'BtnAnular
+        Me.BtnAnular.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnAnular.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.BtnAnular.Location = New System.Drawing.Point(354, 50)
+        Me.BtnAnular.Name = "BtnAnular"
+        Me.BtnAnular.Size = New System.Drawing.Size(167, 66)
+        Me.BtnAnular.Style = DevComponents.DotNetBar.eDotNetBarStyle.OfficeMobile2014
+        Me.BtnAnular.Symbol = ChrW(&HF02F)
+        Me.BtnAnular.SymbolColor = System.Drawing.Color.Red
+        Me.BtnAnular.TabIndex = 37
+        Me.BtnAnular.Text = "ANULAR COMPROBANTE"
         'FormAnularcomprobante
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(542, 666)
-        Me.Controls.Add(Me.BtnImprimir)
+        Me.Controls.Add(Me.BtnAnular)
         Me.Controls.Add(Me.GroupPanel1)
         Me.Controls.Add(Me.GroupBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -375,7 +375,7 @@ Partial Class FormAnularcomprobante
     Friend WithEvents Label7 As Label
     Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
     Friend WithEvents DgvConceptos As DevComponents.DotNetBar.Controls.DataGridViewX
-    Friend WithEvents BtnImprimir As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnAnular As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LabelAnio As DevComponents.DotNetBar.LabelX
     Friend WithEvents Txtobservacion As TextBox
 End Class

@@ -21,21 +21,18 @@ Public Class FormAnularcomprobante
                 If response IsNot Nothing AndAlso ApiClient.GetBoolValue(response, "success") Then
                     ' Fields are read from the top level of the response, not from a nested
                     ' object.
-                    Dim data As JObject = TryCast(response, JObject)
-                    If data IsNot Nothing Then
-                        TxtNcomprobante.Text = ApiClient.GetStringValue(data, "num_comprobante")
-                        TxtDni.Text = ApiClient.GetStringValue(data, "dni_cliente")
-                        TxtApellidosNombres.Text = ApiClient.GetStringValue(data, "cliente")
-                        TextBox1.Text = ApiClient.GetStringValue(data, "dni_estud")
-                        TextBox3.Text = ApiClient.GetStringValue(data, "apellidos_estud") + " " + ApiClient.GetStringValue(data, "nombre_estud")
-                        TextBox2.Text = ApiClient.GetStringValue(data, "grad_estud")
-                        TxtTotal.Text = ApiClient.GetStringValue(data, "total")
-                        ' Keeps only the first 11 characters of fecha and appends hora with no
-                        ' separator; a shorter fecha is kept whole.
-                        dtpfecha.Text = Mid(ApiClient.GetStringValue(data, "fecha"), 1, 11) + ApiClient.GetStringValue(data, "hora")
-                        txtEmisor.Text = ApiClient.GetStringValue(data, "user_cod")
-                        Txtobservacion.Text = ApiClient.GetStringValue(data, "observacion")
-                    End If
+                    TxtNcomprobante.Text = ApiClient.GetStringValue(response, "num_comprobante")
+                    TxtDni.Text = ApiClient.GetStringValue(response, "dni_cliente")
+                    TxtApellidosNombres.Text = ApiClient.GetStringValue(response, "cliente")
+                    TextBox1.Text = ApiClient.GetStringValue(response, "dni_estud")
+                    TextBox3.Text = ApiClient.GetStringValue(response, "apellidos_estud") + " " + ApiClient.GetStringValue(response, "nombre_estud")
+                    TextBox2.Text = ApiClient.GetStringValue(response, "grad_estud")
+                    TxtTotal.Text = ApiClient.GetStringValue(response, "total")
+                    ' Keeps only the first 11 characters of fecha and appends hora with no
+                    ' separator; a shorter fecha is kept whole.
+                    dtpfecha.Text = Mid(ApiClient.GetStringValue(response, "fecha"), 1, 11) + ApiClient.GetStringValue(response, "hora")
+                    txtEmisor.Text = ApiClient.GetStringValue(response, "user_cod")
+                    Txtobservacion.Text = ApiClient.GetStringValue(response, "observacion")
                 End If
             Catch ex As Exception
                 ' The full exception is shown and the not-found check below still runs.
@@ -69,18 +66,18 @@ Public Class FormAnularcomprobante
 
             ' An unsuccessful response binds an empty table, so rows from an earlier receipt do
             ' not stay on screen.
-            Dim BindingSource1 As New DataTable
+            Dim dt As New DataTable
             If response IsNot Nothing AndAlso ApiClient.GetBoolValue(response, "success") Then
-                BindingSource1 = ApiClient.ToDataTable(response)
+                dt = ApiClient.ToDataTable(response)
             End If
 
-            DgvConceptos.DataSource = BindingSource1
+            DgvConceptos.DataSource = dt
             Call formatodatagrid()
 
         End If
         ' This runs even when the DNI check fails; the void handler checks TxtDni again before
         ' acting.
-        BtnImprimir.Enabled = True
+        BtnAnular.Enabled = True
     End Sub
 
     Sub formatodatagrid()
@@ -147,14 +144,14 @@ Public Class FormAnularcomprobante
     Private Sub FormAnularcomprobante_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         limpiar()
         ' Voiding is only possible after a search has reached detall.
-        BtnImprimir.Enabled = False
+        BtnAnular.Enabled = False
         Dim anio As String
         anio = DateTime.Now.ToString("yy")
         LabelAnio.Text = "-" & anio
     End Sub
 
     Private Sub TxtBuscar_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtBuscar.KeyDown
-        If e.KeyCode = Keys.Return Or e.KeyCode = Keys.Return Then
+        If e.KeyCode = Keys.Return Then
             ' Enter only moves focus to the search button; the search runs when that button is
             ' pressed.
             btnBuscar.Focus()
@@ -162,7 +159,7 @@ Public Class FormAnularcomprobante
     End Sub
 
     'anular
-    Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
+    Private Sub BtnAnular_Click(sender As Object, e As EventArgs) Handles BtnAnular.Click
         If TxtDni.Text = "" Then
             MsgBox("Realize la busqueda del comprobante.", vbCritical, "Verifique..!!")
             TxtBuscar.Focus()
@@ -177,7 +174,7 @@ Public Class FormAnularcomprobante
             Call limpiar()
         Else
             ' The button stays disabled until a later search reaches detall.
-            BtnImprimir.Enabled = False
+            BtnAnular.Enabled = False
             Call limpiar()
         End If
 

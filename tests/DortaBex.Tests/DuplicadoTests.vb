@@ -46,7 +46,7 @@ Public Class DuplicadoTests
                      anular.btnBuscar.PerformClick()
                      Assert.Equal("LOPEZ RAUL", anular.TxtApellidosNombres.Text)
                      Assert.Equal(1, anular.DgvConceptos.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
-                     anular.BtnImprimir.PerformClick()
+                     anular.BtnAnular.PerformClick()
                      anular.TxtBuscar.Text = numero
                      anular.btnBuscar.PerformClick()
                      anular.Close()
