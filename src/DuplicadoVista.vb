@@ -24,22 +24,19 @@ Public Class DuplicadoVista
                 Dim response = ApiClient.GetSync("comprobantes.obtener_por_numero", parameters)
 
                 If response IsNot Nothing AndAlso ApiClient.GetBoolValue(response, "success") Then
-                    Dim comp = response
-                    If comp IsNot Nothing Then
-                        ' Keeps at most the first 11 characters of the date, and the hour is
-                        ' appended after it. A shorter value is kept whole.
-                        Dim fechaSolo As String = Mid(ApiClient.GetStringValue(comp, "fecha"), 1, 11)
-                        TxtNcomprobante.Text = ApiClient.GetStringValue(comp, "num_comprobante")
-                        TxtDni.Text = ApiClient.GetStringValue(comp, "dni_cliente")
-                        TxtApellidosNombres.Text = ApiClient.GetStringValue(comp, "cliente")
-                        TextBox1.Text = ApiClient.GetStringValue(comp, "dni_estud")
-                        TextBox3.Text = ApiClient.GetStringValue(comp, "apellidos_estud") & " " & ApiClient.GetStringValue(comp, "nombre_estud")
-                        TextBox2.Text = ApiClient.GetStringValue(comp, "grad_estud")
-                        TxtTotal.Text = ApiClient.GetStringValue(comp, "total")
-                        dtpfecha.Text = fechaSolo & ApiClient.GetStringValue(comp, "hora")
-                        txtEmisor.Text = ApiClient.GetStringValue(comp, "user_cod")
-                        Txtobservacion.Text = ApiClient.GetStringValue(comp, "observacion")
-                    End If
+                    ' Keeps at most the first 11 characters of the date, and the hour is
+                    ' appended after it. A shorter value is kept whole.
+                    Dim fechaSolo As String = Mid(ApiClient.GetStringValue(response, "fecha"), 1, 11)
+                    TxtNcomprobante.Text = ApiClient.GetStringValue(response, "num_comprobante")
+                    TxtDni.Text = ApiClient.GetStringValue(response, "dni_cliente")
+                    TxtApellidosNombres.Text = ApiClient.GetStringValue(response, "cliente")
+                    TextBox1.Text = ApiClient.GetStringValue(response, "dni_estud")
+                    TextBox3.Text = ApiClient.GetStringValue(response, "apellidos_estud") & " " & ApiClient.GetStringValue(response, "nombre_estud")
+                    TextBox2.Text = ApiClient.GetStringValue(response, "grad_estud")
+                    TxtTotal.Text = ApiClient.GetStringValue(response, "total")
+                    dtpfecha.Text = fechaSolo & ApiClient.GetStringValue(response, "hora")
+                    txtEmisor.Text = ApiClient.GetStringValue(response, "user_cod")
+                    Txtobservacion.Text = ApiClient.GetStringValue(response, "observacion")
                 End If
                 ' This runs even when the header lookup failed. In that case it asks for the
                 ' detail of an empty number, and limpiar below then unbinds the grid.
@@ -127,7 +124,7 @@ Public Class DuplicadoVista
         objComprobante.imprimir(objComprobante)
     End Sub
     Private Sub TxtBuscar_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtBuscar.KeyDown
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter Then
             btnBuscar.Focus()
         End If
     End Sub
