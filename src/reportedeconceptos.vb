@@ -119,7 +119,7 @@ Public Class reportedeconceptos
 
     End Sub
 
-    Private Sub DocumentosEmitidos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub reportedeconceptos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         lblnum.Visible = False
@@ -199,7 +199,6 @@ Public Class reportedeconceptos
             Col = ElGrid.ColumnCount
             Fila = ElGrid.RowCount
 
-            Dim i As Integer
             'recorre todas las filas, y por cada fila todas las columnas
             'grabando en siguiente caracter del acumulador
             For j As Integer = 1 To Col
@@ -217,10 +216,10 @@ Public Class reportedeconceptos
                 Next
                 ProgressBar1.Value = Filas
             Next
-            Dim Conteo As String
-            Conteo = DateTime.Now.ToString("dd-MM-yyyy")
+            Dim fecha As String
+            fecha = DateTime.Now.ToString("dd-MM-yyyy")
             'titulo en el libro
-            Hoja_trabajo.Name = "Reporte realizado " & Conteo
+            Hoja_trabajo.Name = "Reporte realizado " & fecha
             'pone el texto en negrita y centrado
             Hoja_trabajo.Rows.Item(1).Font.Bold = 1
             Hoja_trabajo.Rows.Item(1).HorizontalAlignment = 3
