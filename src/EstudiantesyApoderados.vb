@@ -1,6 +1,6 @@
 Public Class EstudiantesyApoderados
 
-    Private Sub ListadePersonas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub EstudiantesyApoderados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call limpiar()
     End Sub
 
@@ -137,10 +137,10 @@ Public Class EstudiantesyApoderados
             ' Reads cells by position, assuming columns 0, 1 and 2 are the ID, the names and the
             ' surnames.
             Dim DNI As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(0).Value
-            Dim CLIENT1 As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(1).Value
-            Dim CLIENT2 As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(2).Value
+            Dim Nombres As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(1).Value
+            Dim Apellidos As String = DgvClientes.Rows(Me.DgvClientes.CurrentRow.Index).Cells(2).Value
             ' Puts the surname first: "PEREZ" and "ANA" give "PEREZ ANA".
-            Dim NComplet As String = CLIENT2 & " " & CLIENT1
+            Dim NComplet As String = Apellidos & " " & Nombres
 
             TextBox1.Text = DNI
             TextBox2.Text = NComplet

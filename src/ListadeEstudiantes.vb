@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar
 
 Public Class ListadeEstudiantes
 
-    Private Sub ListadePersonas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ListadeEstudiantes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LblAnio.Text = DateTime.Now.ToString("yyyy")
         limpiar()
         Mostrardatos()
