@@ -247,7 +247,7 @@ Public Class DocumentosEmitidos
                 If columna.Visible = True Then
                     ' Each column is boxed from header row 5 down to the last data row. With no
                     ' data rows, only row 5 is boxed.
-                    Colu = .Range(s_col_let & l_caracter & CShort(5).ToString, s_col_let & l_caracter & (i_num_fila - 1).ToString)
+                    Colu = .Range(s_col_let & l_caracter & i_con_row.ToString, s_col_let & l_caracter & (i_num_fila - 1).ToString)
                     Colu.BorderAround(, XlBorderWeight.xlThin)
                     If l_caracter = "Z" Then       'Compara si el caracter es 'Z'
                         l_caracter = "A"
@@ -262,7 +262,7 @@ Public Class DocumentosEmitidos
             Next
             ' This outer box covers headers and data, from A5 to the last column and last row
             ' written.
-            Dim RangoTotal As Range = .Range("A" & CShort(5).ToString, s_final_col_let_pre & s_final_col_let & (i_num_fila - 1).ToString)
+            Dim RangoTotal As Range = .Range("A" & i_con_row.ToString, s_final_col_let_pre & s_final_col_let & (i_num_fila - 1).ToString)
             RangoTotal.Select()
             RangoTotal.Columns.AutoFit()
             RangoTotal.Columns.BorderAround(1, Microsoft.Office.Interop.Excel.XlBorderWeight.xlMedium)
