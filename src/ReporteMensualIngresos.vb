@@ -194,7 +194,7 @@ Public Class ReporteMensualIngresos
                     ' With the 13 columns of this report, the last header cell is M5.
                     columnaEnLetra = prefijoLetra + columnaEnLetraPosterior & filaGrilla.ToString
                     'Llenamos de valor las cabeceras de las columnas:
-                    With CType(hoja.Range(columnaEnLetra, Type.Missing), Microsoft.Office.Interop.Excel.Range)
+                    With hoja.Range(columnaEnLetra, Type.Missing)
                         .Value = col.HeaderText
                         .EntireColumn.Font.Size = 8
                         'Veriicamos si la columna contiene valores númericos. Así podemos darle formato al
@@ -214,7 +214,7 @@ Public Class ReporteMensualIngresos
             Next
             'Se toma la fila de cabeceras del grid como rango (Range).
             'El rango por ejemplo será de A5 a J5
-            rango = CType(hoja.Range("A" & filaGrilla.ToString, prefijoLetra + columnaEnLetraPosterior & filaGrilla.ToString), Microsoft.Office.Interop.Excel.Range)
+            rango = hoja.Range("A" & filaGrilla.ToString, prefijoLetra + columnaEnLetraPosterior & filaGrilla.ToString)
 
             'Creamos el borde de la cabecera del GRID
             rango.BorderAround(1, Microsoft.Office.Interop.Excel.XlBorderWeight.xlMedium, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic, Type.Missing)
@@ -266,7 +266,7 @@ Public Class ReporteMensualIngresos
                 'Se crean los bordes del Grid pera las filas del DataGridView1.
                 'el rango es establecido en la columna final (prefijoLetra + columnaEnLetraPosterior ) y de la fila 6 en adelante
                 'ya que de la 1 a la 3 son los titúlos y la 5 las cabeceras.
-                rango1 = CType(hoja.Range("A" & filaGrillaF.ToString, columnaEnCeldas + filaGrillaF.ToString), Microsoft.Office.Interop.Excel.Range)
+                rango1 = hoja.Range("A" & filaGrillaF.ToString, columnaEnCeldas + filaGrillaF.ToString)
 
                 rango1.Rows.BorderAround(Type.Missing, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic, Type.Missing)
 
@@ -291,8 +291,8 @@ Public Class ReporteMensualIngresos
 
                 If col.Visible = True Then
                     With hoja
-                        Dim rangoHorizontal As Microsoft.Office.Interop.Excel.Range = CType(hoja.Range(prefijo + columnaEnLetraPosterior & "5", _
-                              prefijo + columnaEnLetraPosterior & (ultimoF - 1).ToString()), Microsoft.Office.Interop.Excel.Range)
+                        Dim rangoHorizontal As Microsoft.Office.Interop.Excel.Range = hoja.Range(prefijo + columnaEnLetraPosterior & filaGrilla.ToString, _
+                              prefijo + columnaEnLetraPosterior & (ultimoF - 1).ToString())
                         rangoHorizontal.BorderAround(Type.Missing, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic, Type.Missing)
                         If columnaEnLetraPosterior = "Z" Then
                             columnaEnLetraPosterior = "A"           'reiniciamos la letra columnaEnLetra para que vuelva a ser "A"
@@ -308,7 +308,7 @@ Public Class ReporteMensualIngresos
             Next
             With hoja
                 'Ajustamos el ancho de las columnas al contenido y bordeamos toda la tabla
-                Dim rango2 As Microsoft.Office.Interop.Excel.Range = CType(hoja.Range("A5", prefijoF0 + columnaEnLetraPosteriorF0 & (ultimoF - 1).ToString), Microsoft.Office.Interop.Excel.Range)
+                Dim rango2 As Microsoft.Office.Interop.Excel.Range = hoja.Range("A" & filaGrilla.ToString, prefijoF0 + columnaEnLetraPosteriorF0 & (ultimoF - 1).ToString)
                 rango2.Select()
                 rango2.Columns.AutoFit()
 
@@ -344,7 +344,6 @@ Public Class ReporteMensualIngresos
     End Sub
 
     Private Sub Button5_Click_1(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim titulo As String = CBanios.Text
         ' The third heading line is the generation date, shown in the current culture's date
         ' format.
         ExportarDatosExcel(DataGridView1, "Fecha de generación: " & Now.Date)
