@@ -26,7 +26,7 @@ Partial Class RegClientes
         Me.DgvClientes = New System.Windows.Forms.DataGridView()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.txttelefono = New System.Windows.Forms.TextBox()
-        Me.txtdireccion = New System.Windows.Forms.TextBox()
+        Me.txtsituacion = New System.Windows.Forms.TextBox()
         Me.txtapellidos = New System.Windows.Forms.TextBox()
         Me.txtnombres = New System.Windows.Forms.TextBox()
         Me.txtdni = New System.Windows.Forms.TextBox()
@@ -68,7 +68,7 @@ Partial Class RegClientes
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.txttelefono)
-        Me.GroupBox1.Controls.Add(Me.txtdireccion)
+        Me.GroupBox1.Controls.Add(Me.txtsituacion)
         Me.GroupBox1.Controls.Add(Me.txtapellidos)
         Me.GroupBox1.Controls.Add(Me.txtnombres)
         Me.GroupBox1.Controls.Add(Me.txtdni)
@@ -97,16 +97,16 @@ Partial Class RegClientes
         Me.txttelefono.TabIndex = 17
         Me.txttelefono.Text = "0"
         '
-        'txtdireccion
+        'txtsituacion
         '
-        Me.txtdireccion.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtdireccion.Enabled = False
-        Me.txtdireccion.Location = New System.Drawing.Point(280, 89)
-        Me.txtdireccion.Margin = New System.Windows.Forms.Padding(4)
-        Me.txtdireccion.Name = "txtdireccion"
-        Me.txtdireccion.Size = New System.Drawing.Size(80, 22)
-        Me.txtdireccion.TabIndex = 16
-        Me.txtdireccion.Text = "-"
+        Me.txtsituacion.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtsituacion.Enabled = False
+        Me.txtsituacion.Location = New System.Drawing.Point(280, 89)
+        Me.txtsituacion.Margin = New System.Windows.Forms.Padding(4)
+        Me.txtsituacion.Name = "txtsituacion"
+        Me.txtsituacion.Size = New System.Drawing.Size(80, 22)
+        Me.txtsituacion.TabIndex = 16
+        Me.txtsituacion.Text = "-"
         '
         'txtapellidos
         '
@@ -344,7 +344,7 @@ Partial Class RegClientes
     Friend WithEvents DgvClientes As DataGridView
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents txttelefono As TextBox
-    Friend WithEvents txtdireccion As TextBox
+    Friend WithEvents txtsituacion As TextBox
     Friend WithEvents txtapellidos As TextBox
     Friend WithEvents txtnombres As TextBox
     Friend WithEvents txtdni As TextBox

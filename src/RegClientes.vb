@@ -62,7 +62,7 @@ Public Class RegClientes
 
         txtnombres.Enabled = True
         txtapellidos.Enabled = True
-        txtdireccion.Enabled = True
+        txtsituacion.Enabled = True
         txttelefono.Enabled = True
         txtdni.Focus() 'Posiciona el foco en el primer campo para escribir el nuevo cliente
     End Sub
@@ -81,17 +81,17 @@ Public Class RegClientes
                         MsgBox("El Usuario con el DNI " & txtdni.Text & " ya esta registrado, VERIFIQUE", MsgBoxStyle.Critical)
                     Else
                         ' Ajustes de datos vacios
-                        If txtdireccion.Text = "" Then txtdireccion.Text = "-"
+                        If txtsituacion.Text = "" Then txtsituacion.Text = "-"
                         If txttelefono.Text = "" Then txttelefono.Text = "0"
 
-                        ' The direccion box holds the client status, sent as situa_cliente. The
-                        ' "-" and "0" fallbacks match the designer defaults for status and phone.
+                        ' The status goes as situa_cliente. The "-" and "0" fallbacks match the
+                        ' designer defaults for status and phone.
                         Dim data As New Dictionary(Of String, String) From {
                             {"dni_cliente", txtdni.Text},
                             {"nombre_cliente", txtnombres.Text},
                             {"apellidos", txtapellidos.Text},
                             {"cel_cliente", txttelefono.Text},
-                            {"situa_cliente", txtdireccion.Text},
+                            {"situa_cliente", txtsituacion.Text},
                             {"registro_cliente", Date.Now.ToString("yyyy-MM-dd")}
                         }
                         Dim json = ApiClient.PostSync("clientes.insertar", data)
@@ -110,7 +110,7 @@ Public Class RegClientes
                         txtdni.Clear()
                         txtnombres.Clear()
                         txtapellidos.Clear()
-                        txtdireccion.Text = "-"
+                        txtsituacion.Text = "-"
                         txttelefono.Text = "0"
                         txtdni.Focus()
                     End If
@@ -130,7 +130,7 @@ Public Class RegClientes
                     {"nombre_cliente", txtnombres.Text},
                     {"apellidos", txtapellidos.Text},
                     {"cel_cliente", txttelefono.Text},
-                    {"situa_cliente", txtdireccion.Text}
+                    {"situa_cliente", txtsituacion.Text}
                 }
                 Dim json = ApiClient.PostSync("clientes.actualizar", upd)
 
@@ -143,7 +143,7 @@ Public Class RegClientes
                 txtdni.Enabled = False
                 txtnombres.Enabled = False
                 txtapellidos.Enabled = False
-                txtdireccion.Enabled = False
+                txtsituacion.Enabled = False
                 txttelefono.Enabled = False
                 limpiar()
                 BtnNuevo.Enabled = True
@@ -167,7 +167,7 @@ Public Class RegClientes
 
         txtnombres.Enabled = False
         txtapellidos.Enabled = False
-        txtdireccion.Enabled = False
+        txtsituacion.Enabled = False
         txttelefono.Enabled = False
         BtnNuevo.Focus()
     End Sub
@@ -184,7 +184,7 @@ Public Class RegClientes
 
             txtnombres.Enabled = True
             txtapellidos.Enabled = True
-            txtdireccion.Enabled = True
+            txtsituacion.Enabled = True
             txttelefono.Enabled = True
 
             BtnNuevo.Enabled = False
@@ -203,14 +203,14 @@ Public Class RegClientes
         txtnombres.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(2).Value
         txtapellidos.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(3).Value
         txttelefono.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(4).Value
-        txtdireccion.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(5).Value
+        txtsituacion.Text = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(5).Value
         BtnModificar.Enabled = True
     End Sub
     Sub limpiar()
         txtdni.Clear()
         txtnombres.Clear()
         txtapellidos.Clear()
-        txtdireccion.Clear()
+        txtsituacion.Clear()
         txttelefono.Clear()
     End Sub
 End Class
