@@ -31,12 +31,12 @@ Partial Class ListaConceptos
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.GroupPanel1 = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me.BtnAgregar = New DevComponents.DotNetBar.ButtonX()
-        Me.DgvClientes = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.DgvConceptos = New DevComponents.DotNetBar.Controls.DataGridViewX()
         Me.IntegerInput1 = New DevComponents.Editors.IntegerInput()
         Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
         Me.GroupBox2.SuspendLayout()
         Me.GroupPanel1.SuspendLayout()
-        CType(Me.DgvClientes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DgvConceptos, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.IntegerInput1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         'GroupBox2
@@ -84,7 +84,7 @@ Partial Class ListaConceptos
         Me.GroupPanel1.Controls.Add(Me.LabelX1)
         Me.GroupPanel1.Controls.Add(Me.IntegerInput1)
         Me.GroupPanel1.Controls.Add(Me.BtnAgregar)
-        Me.GroupPanel1.Controls.Add(Me.DgvClientes)
+        Me.GroupPanel1.Controls.Add(Me.DgvConceptos)
         Me.GroupPanel1.Controls.Add(Me.GroupBox2)
         Me.GroupPanel1.DisabledBackColor = System.Drawing.Color.Empty
         Me.GroupPanel1.Location = New System.Drawing.Point(9, 8)
@@ -121,11 +121,11 @@ Partial Class ListaConceptos
         Me.BtnAgregar.Symbol = ChrW(&HF112)
         Me.BtnAgregar.TabIndex = 21
         Me.BtnAgregar.Text = "  Agregar"
-        'DgvClientes
-        Me.DgvClientes.AllowUserToAddRows = False
-        Me.DgvClientes.AllowUserToDeleteRows = False
-        Me.DgvClientes.BackgroundColor = System.Drawing.SystemColors.ButtonHighlight
-        Me.DgvClientes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        'DgvConceptos
+        Me.DgvConceptos.AllowUserToAddRows = False
+        Me.DgvConceptos.AllowUserToDeleteRows = False
+        Me.DgvConceptos.BackgroundColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.DgvConceptos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 7.8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -133,17 +133,17 @@ Partial Class ListaConceptos
         DataGridViewCellStyle1.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle1.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DgvClientes.DefaultCellStyle = DataGridViewCellStyle1
-        Me.DgvClientes.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
-        Me.DgvClientes.Location = New System.Drawing.Point(8, 123)
-        Me.DgvClientes.Name = "DgvClientes"
-        Me.DgvClientes.ReadOnly = True
-        Me.DgvClientes.RowHeadersVisible = False
-        Me.DgvClientes.RowHeadersWidth = 51
-        Me.DgvClientes.RowTemplate.Height = 24
-        Me.DgvClientes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DgvClientes.Size = New System.Drawing.Size(504, 150)
-        Me.DgvClientes.TabIndex = 21
+        Me.DgvConceptos.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DgvConceptos.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
+        Me.DgvConceptos.Location = New System.Drawing.Point(8, 123)
+        Me.DgvConceptos.Name = "DgvConceptos"
+        Me.DgvConceptos.ReadOnly = True
+        Me.DgvConceptos.RowHeadersVisible = False
+        Me.DgvConceptos.RowHeadersWidth = 51
+        Me.DgvConceptos.RowTemplate.Height = 24
+        Me.DgvConceptos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DgvConceptos.Size = New System.Drawing.Size(504, 150)
+        Me.DgvConceptos.TabIndex = 21
         'IntegerInput1
         Me.IntegerInput1.BackgroundStyle.Class = "DateTimeInputBackground"
         Me.IntegerInput1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
@@ -184,7 +184,7 @@ Partial Class ListaConceptos
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
         Me.GroupPanel1.ResumeLayout(False)
-        CType(Me.DgvClientes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DgvConceptos, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.IntegerInput1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -197,7 +197,7 @@ Partial Class ListaConceptos
     Friend WithEvents TextBox3 As TextBox
     Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
     Friend WithEvents BtnAgregar As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents DgvClientes As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents DgvConceptos As DevComponents.DotNetBar.Controls.DataGridViewX
     Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
     Friend WithEvents IntegerInput1 As DevComponents.Editors.IntegerInput
 End Class

@@ -20,45 +20,45 @@ Public Class ListaConceptos
             {"filtro", Txtbuscar.Text}
         }
 
-        ' 1. Pegamos al API usando la función sincrónica
+        ' Pegamos al API usando la función sincrónica
         Dim JsonRespuesta As JObject = ApiClient.GetSync("productos.listar_combo", Datos)
 
-        ' 2. Verificamos si fue exitoso
+        ' Verificamos si fue exitoso
         If JsonRespuesta("success").ToString().ToLower() = "true" Then
-            ' 3. Convertimos los datos a DataTable y los ponemos en el grid
-            DgvClientes.DataSource = ApiClient.ToDataTable(JsonRespuesta)
+            ' Convertimos los datos a DataTable y los ponemos en el grid
+            DgvConceptos.DataSource = ApiClient.ToDataTable(JsonRespuesta)
         End If
 
         formatodatagrid()
     End Sub
     Public Sub formatodatagrid()
         ' The grid has no columns until a request succeeds, and there must be at least three.
-        If DgvClientes.Columns.Count = 0 Then Exit Sub
+        If DgvConceptos.Columns.Count = 0 Then Exit Sub
 
-        DgvClientes.Columns(0).HeaderText = "COD"
-        DgvClientes.Columns(1).HeaderText = "DETALLE"
-        DgvClientes.Columns(2).HeaderText = "PRECIO"
+        DgvConceptos.Columns(0).HeaderText = "COD"
+        DgvConceptos.Columns(1).HeaderText = "DETALLE"
+        DgvConceptos.Columns(2).HeaderText = "PRECIO"
 
         ' Widths follow the grid width, so at 504 pixels they round to 60, 333 and 76.
-        DgvClientes.Columns(0).Width = DgvClientes.Width * 0.12
-        DgvClientes.Columns(1).Width = DgvClientes.Width * 0.66
-        DgvClientes.Columns(2).Width = DgvClientes.Width * 0.15
+        DgvConceptos.Columns(0).Width = DgvConceptos.Width * 0.12
+        DgvConceptos.Columns(1).Width = DgvConceptos.Width * 0.66
+        DgvConceptos.Columns(2).Width = DgvConceptos.Width * 0.15
 
 
-        DgvClientes.Columns(2).DefaultCellStyle.Format = "##,##0.00"
-        DgvClientes.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopRight
+        DgvConceptos.Columns(2).DefaultCellStyle.Format = "##,##0.00"
+        DgvConceptos.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopRight
 
     End Sub
 
     Private Sub BtnAgregar_Click_1(sender As Object, e As EventArgs) Handles BtnAgregar.Click
         ' With no row shown, the boxes hold nothing or an earlier selection.
-        If DgvClientes.CurrentRow Is Nothing Then Exit Sub
+        If DgvConceptos.CurrentRow Is Nothing Then Exit Sub
         Dim exist As Boolean = False
 
         For Each fRow As DataGridViewRow In EmisiondeComprobante.DgvConceptos.Rows
             ' Duplicates are matched only by the code in column 0 of the invoice grid against the
             ' selected product's code.
-            If Convert.ToString(fRow.Cells(0).Value).Equals(DgvClientes.CurrentRow.Cells(0).Value) Then ' aquí verificas si existe
+            If Convert.ToString(fRow.Cells(0).Value).Equals(DgvConceptos.CurrentRow.Cells(0).Value) Then ' aquí verificas si existe
                 exist = True
             End If
         Next
@@ -78,14 +78,14 @@ Public Class ListaConceptos
         ' With a row chosen, the window closes whether or not the line was added.
         Me.Close()
     End Sub
-    Private Sub DgvClientes_SelectionChanged_1(sender As Object, e As EventArgs) Handles DgvClientes.SelectionChanged
-        If DgvClientes.CurrentRow Is Nothing Then Exit Sub
-        If DgvClientes.CurrentCell.Selected Then
-            DgvClientes.CurrentRow.Selected = True
+    Private Sub DgvConceptos_SelectionChanged_1(sender As Object, e As EventArgs) Handles DgvConceptos.SelectionChanged
+        If DgvConceptos.CurrentRow Is Nothing Then Exit Sub
+        If DgvConceptos.CurrentCell.Selected Then
+            DgvConceptos.CurrentRow.Selected = True
         End If
-        Dim colum1 As String = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(0).Value
-        Dim Col2 As String = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(1).Value
-        Dim Col3 As String = DgvClientes.Rows(DgvClientes.CurrentRow.Index).Cells(2).Value
+        Dim colum1 As String = DgvConceptos.Rows(DgvConceptos.CurrentRow.Index).Cells(0).Value
+        Dim Col2 As String = DgvConceptos.Rows(DgvConceptos.CurrentRow.Index).Cells(1).Value
+        Dim Col3 As String = DgvConceptos.Rows(DgvConceptos.CurrentRow.Index).Cells(2).Value
 
         TextBox1.Text = colum1
         TextBox2.Text = Col2

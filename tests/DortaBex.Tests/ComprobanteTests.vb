@@ -11,7 +11,7 @@ Public Class ComprobanteTests
     Private Shared Sub AgregarConcepto(emision As EmisiondeComprobante, nombre As String, cantidad As Integer)
         AlAbrir(Of ListaConceptos)(Sub(lista)
                                        lista.Txtbuscar.Text = nombre
-                                       Elegir(lista.DgvClientes, 1, nombre)
+                                       Elegir(lista.DgvConceptos, 1, nombre)
                                        lista.IntegerInput1.Value = cantidad
                                        lista.BtnAgregar.PerformClick()
                                    End Sub)
