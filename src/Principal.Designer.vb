@@ -57,7 +57,7 @@ Partial Class Principal
         Me.MetroTileItem1 = New DevComponents.DotNetBar.Metro.MetroTileItem()
         Me.MetroReportedetalla = New DevComponents.DotNetBar.Metro.MetroTileItem()
         Me.MetroTileItem3 = New DevComponents.DotNetBar.Metro.MetroTileItem()
-        Me.MetroReportDetallado = New DevComponents.DotNetBar.Metro.MetroTileItem()
+        Me.MetroReporteConceptos = New DevComponents.DotNetBar.Metro.MetroTileItem()
         Me.MetroTileItem17 = New DevComponents.DotNetBar.Metro.MetroTileItem()
         Me.SideNavPanel4 = New DevComponents.DotNetBar.Controls.SideNavPanel()
         Me.PictureBox4 = New System.Windows.Forms.PictureBox()
@@ -456,7 +456,7 @@ Partial Class Principal
         Me.ItemContainer1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.ItemContainer1.MultiLine = True
         Me.ItemContainer1.Name = "ItemContainer1"
-        Me.ItemContainer1.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.MetroTileItem1, Me.MetroReportedetalla, Me.MetroTileItem3, Me.MetroReportDetallado, Me.MetroTileItem17})
+        Me.ItemContainer1.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.MetroTileItem1, Me.MetroReportedetalla, Me.MetroTileItem3, Me.MetroReporteConceptos, Me.MetroTileItem17})
         Me.ItemContainer1.TitleMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.ItemContainer1.TitleStyle.Class = "MetroTileGroupTitle"
         Me.ItemContainer1.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
@@ -493,15 +493,15 @@ Partial Class Principal
         Me.MetroTileItem3.TileStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.MetroTileItem3.Visible = False
         '
-        'MetroReportDetallado
+        'MetroReporteConceptos
         '
-        Me.MetroReportDetallado.Name = "MetroReportDetallado"
-        Me.MetroReportDetallado.Symbol = "" & Global.Microsoft.VisualBasic.ChrW(61498)
-        Me.MetroReportDetallado.SymbolColor = System.Drawing.Color.Empty
-        Me.MetroReportDetallado.SymbolSize = 40.0!
-        Me.MetroReportDetallado.Text = "Reporte por Conceptos"
-        Me.MetroReportDetallado.TileColor = DevComponents.DotNetBar.Metro.eMetroTileColor.Default
-        Me.MetroReportDetallado.TileStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.MetroReporteConceptos.Name = "MetroReporteConceptos"
+        Me.MetroReporteConceptos.Symbol = "" & Global.Microsoft.VisualBasic.ChrW(61498)
+        Me.MetroReporteConceptos.SymbolColor = System.Drawing.Color.Empty
+        Me.MetroReporteConceptos.SymbolSize = 40.0!
+        Me.MetroReporteConceptos.Text = "Reporte por Conceptos"
+        Me.MetroReporteConceptos.TileColor = DevComponents.DotNetBar.Metro.eMetroTileColor.Default
+        Me.MetroReporteConceptos.TileStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
         'MetroTileItem17
         '
@@ -820,7 +820,7 @@ Partial Class Principal
     Friend WithEvents MetroTileItem1 As DevComponents.DotNetBar.Metro.MetroTileItem
     Friend WithEvents MetroReportedetalla As DevComponents.DotNetBar.Metro.MetroTileItem
     Friend WithEvents MetroTileItem3 As DevComponents.DotNetBar.Metro.MetroTileItem
-    Friend WithEvents MetroReportDetallado As DevComponents.DotNetBar.Metro.MetroTileItem
+    Friend WithEvents MetroReporteConceptos As DevComponents.DotNetBar.Metro.MetroTileItem
     Friend WithEvents MetroTileItem17 As DevComponents.DotNetBar.Metro.MetroTileItem
     Friend WithEvents SideNavPanel2 As DevComponents.DotNetBar.Controls.SideNavPanel
     Friend WithEvents MetroTilePanel2 As DevComponents.DotNetBar.Metro.MetroTilePanel

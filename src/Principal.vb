@@ -90,7 +90,7 @@ Public Class Principal
         ReporteMensualIngresos.ShowDialog()
     End Sub
 
-    Private Sub MetroReportDetallado_Click(sender As Object, e As EventArgs) Handles MetroReportDetallado.Click
+    Private Sub MetroReporteConceptos_Click(sender As Object, e As EventArgs) Handles MetroReporteConceptos.Click
         reportedeconceptos.ShowDialog()
     End Sub
 
