@@ -85,10 +85,9 @@ Public Class PromoverEstudiantes
 
         Dim promovidos As Integer = 0
         For Each fila As DataGridViewRow In DgEstudiantes.Rows
-            Dim imprimir As Boolean = True
             ' The checkbox column is compared with True, so a cell the user never touched, whose
             ' value is Nothing, counts as not ticked and the row is skipped.
-            If imprimir = fila.Cells(6).Value Then      'Evalúo el checkbox
+            If fila.Cells(6).Value = True Then      'Evalúo el checkbox
                 Dim añooriginal As String = CStr(fila.Cells(3).Value)
                 Dim dni As String = CStr(fila.Cells(0).Value)
                 ' Built as surnames then given names, for the warning message only.
