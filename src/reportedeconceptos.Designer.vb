@@ -36,13 +36,13 @@ Partial Class reportedeconceptos
         Me.CheckConceptos = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.CheckGeneral = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.btnmostrar = New DevComponents.DotNetBar.ButtonX()
-        Me.CmbEstado = New System.Windows.Forms.ComboBox()
+        Me.CmbConcepto = New System.Windows.Forms.ComboBox()
         Me.dtfecfin = New System.Windows.Forms.DateTimePicker()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.dtfecini = New System.Windows.Forms.DateTimePicker()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
-        Me.TxtEstado = New System.Windows.Forms.TextBox()
+        Me.TxtConcepto = New System.Windows.Forms.TextBox()
         Me.BtnExportarX = New System.Windows.Forms.Button()
         Me.grddetalle1 = New System.Windows.Forms.DataGridView()
         Me.GroupPanel1.SuspendLayout()
@@ -198,7 +198,7 @@ Partial Class reportedeconceptos
         Me.GroupBox1.Controls.Add(Me.CheckConceptos)
         Me.GroupBox1.Controls.Add(Me.CheckGeneral)
         Me.GroupBox1.Controls.Add(Me.btnmostrar)
-        Me.GroupBox1.Controls.Add(Me.CmbEstado)
+        Me.GroupBox1.Controls.Add(Me.CmbConcepto)
         Me.GroupBox1.Controls.Add(Me.dtfecfin)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label1)
@@ -255,15 +255,15 @@ Partial Class reportedeconceptos
         Me.btnmostrar.TabIndex = 56
         Me.btnmostrar.Text = "BUSCAR"
         '
-        'CmbEstado
+        'CmbConcepto
         '
-        Me.CmbEstado.Enabled = False
-        Me.CmbEstado.FormattingEnabled = True
-        Me.CmbEstado.Location = New System.Drawing.Point(208, 86)
-        Me.CmbEstado.Margin = New System.Windows.Forms.Padding(4)
-        Me.CmbEstado.Name = "CmbEstado"
-        Me.CmbEstado.Size = New System.Drawing.Size(283, 24)
-        Me.CmbEstado.TabIndex = 55
+        Me.CmbConcepto.Enabled = False
+        Me.CmbConcepto.FormattingEnabled = True
+        Me.CmbConcepto.Location = New System.Drawing.Point(208, 86)
+        Me.CmbConcepto.Margin = New System.Windows.Forms.Padding(4)
+        Me.CmbConcepto.Name = "CmbConcepto"
+        Me.CmbConcepto.Size = New System.Drawing.Size(283, 24)
+        Me.CmbConcepto.TabIndex = 55
         '
         'dtfecfin
         '
@@ -310,14 +310,14 @@ Partial Class reportedeconceptos
         Me.ProgressBar1.Size = New System.Drawing.Size(121, 10)
         Me.ProgressBar1.TabIndex = 55
         '
-        'TxtEstado
+        'TxtConcepto
         '
-        Me.TxtEstado.Enabled = False
-        Me.TxtEstado.Location = New System.Drawing.Point(1070, 43)
-        Me.TxtEstado.Margin = New System.Windows.Forms.Padding(4)
-        Me.TxtEstado.Name = "TxtEstado"
-        Me.TxtEstado.Size = New System.Drawing.Size(90, 22)
-        Me.TxtEstado.TabIndex = 57
+        Me.TxtConcepto.Enabled = False
+        Me.TxtConcepto.Location = New System.Drawing.Point(1070, 43)
+        Me.TxtConcepto.Margin = New System.Windows.Forms.Padding(4)
+        Me.TxtConcepto.Name = "TxtConcepto"
+        Me.TxtConcepto.Size = New System.Drawing.Size(90, 22)
+        Me.TxtConcepto.TabIndex = 57
         '
         'BtnExportarX
         '
@@ -347,7 +347,7 @@ Partial Class reportedeconceptos
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(942, 604)
         Me.Controls.Add(Me.GroupPanel1)
-        Me.Controls.Add(Me.TxtEstado)
+        Me.Controls.Add(Me.TxtConcepto)
         Me.Controls.Add(Me.BtnExportarX)
         Me.Controls.Add(Me.grddetalle1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -379,13 +379,13 @@ Partial Class reportedeconceptos
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents btnmostrar As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents CmbEstado As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbConcepto As System.Windows.Forms.ComboBox
     Friend WithEvents dtfecfin As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents dtfecini As System.Windows.Forms.DateTimePicker
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
-    Friend WithEvents TxtEstado As System.Windows.Forms.TextBox
+    Friend WithEvents TxtConcepto As System.Windows.Forms.TextBox
     Friend WithEvents BtnExportarX As System.Windows.Forms.Button
     Friend WithEvents grddetalle1 As System.Windows.Forms.DataGridView
     Friend WithEvents CheckConceptos As DevComponents.DotNetBar.Controls.CheckBoxX

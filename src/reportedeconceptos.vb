@@ -123,7 +123,7 @@ Public Class reportedeconceptos
         GroupBox1.Enabled = True
         GroupBox2.Enabled = True
         lblnum.Visible = False
-        CmbEstado.Text = ""
+        CmbConcepto.Text = ""
         grddetalle.DataSource = Nothing
         ProgressBar1.Visible = False
         ProgressBar1.Value = 0
@@ -135,9 +135,9 @@ Public Class reportedeconceptos
 
             ' Runs after cargarconceptos, which adds the table bound here. When no table was
             ' added, the exception is caught and the combo stays unbound.
-            CmbEstado.DataSource = ds.Tables(0)
-            CmbEstado.DisplayMember = "nombre_prod"
-            CmbEstado.ValueMember = "cod_producto"
+            CmbConcepto.DataSource = ds.Tables(0)
+            CmbConcepto.DisplayMember = "nombre_prod"
+            CmbConcepto.ValueMember = "cod_producto"
 
         Catch ex As Exception
         End Try
@@ -151,14 +151,14 @@ Public Class reportedeconceptos
         GridAExcel(Me.grddetalle)
     End Sub
     ''' <summary>
-    ''' TxtEstado sits outside the client area and holds the cod_producto value sent by the detailed
+    ''' TxtConcepto sits outside the client area and holds the cod_producto value sent by the detailed
     ''' search.
     ''' </summary>
-    Private Sub CmbEstado_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles CmbEstado.SelectionChangeCommitted
+    Private Sub CmbConcepto_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles CmbConcepto.SelectionChangeCommitted
         Dim ID As String
 
         ' Obtener el valor seleccionado en la columna oculta (numeric_value)
-        Dim selectedValue = Me.CmbEstado.SelectedValue
+        Dim selectedValue = Me.CmbConcepto.SelectedValue
 
         If Not selectedValue Is Nothing Then
 
@@ -166,7 +166,7 @@ Public Class reportedeconceptos
             ID = Convert.ToString(selectedValue)
 
             ' Actualizar el TextBox con el valor numérico
-            TxtEstado.Text = ID
+            TxtConcepto.Text = ID
         End If
 
     End Sub
@@ -499,11 +499,11 @@ Public Class reportedeconceptos
                 BtnExportar.Enabled = True
             End If
         Else
-            ' The code sent to the server is TxtEstado. It changes only when a selection is
+            ' The code sent to the server is TxtConcepto. It changes only when a selection is
             ' committed or the concepts option is checked.
-            If CmbEstado.Text = "" Then
+            If CmbConcepto.Text = "" Then
                 MsgBox("Seleccione el Concepto", vbCritical, "Verifique..!!")
-                CmbEstado.Focus()
+                CmbConcepto.Focus()
 
             Else
                 lblnum.Visible = True
@@ -511,7 +511,7 @@ Public Class reportedeconceptos
                 Dim parametros1 As New Dictionary(Of String, String) From {
                     {"fecha_ini", dtfecini.Value.ToString("yyyy-MM-dd")},
                     {"fecha_fin", dtfecfin.Value.ToString("yyyy-MM-dd")},
-                    {"cod_producto", Me.TxtEstado.Text}
+                    {"cod_producto", Me.TxtConcepto.Text}
                     }
 
                 ' Llamada al endpoint GET con parámetros
@@ -571,18 +571,18 @@ Public Class reportedeconceptos
         ' The title uses dd-MM-yyyy while the requests send yyyy-MM-dd.
         Dim totfecini As String = dtfecini.Value.ToString("dd-MM-yyyy")
         Dim totfecfin As String = dtfecfin.Value.ToString("dd-MM-yyyy")
-        Dim totestado As String = CmbEstado.Text
+        Dim totconcepto As String = CmbConcepto.Text
 
         If CheckGeneral.Checked = True Then
             ExportarDatosExcel(grddetalle, "Emitidos del " + totfecini + " al " + totfecfin)
         Else
-            ExportarDatosExcel(grddetalle, "Comprobantes emitidos por  " + totestado + " del " + totfecini + " al " + totfecfin)
+            ExportarDatosExcel(grddetalle, "Comprobantes emitidos por  " + totconcepto + " del " + totfecini + " al " + totfecfin)
         End If
 
     End Sub
 
     Private Sub CheckGeneral_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckGeneral.CheckedChanged
-        CmbEstado.Enabled = False
+        CmbConcepto.Enabled = False
     End Sub
 
     ''' <summary>
@@ -590,11 +590,11 @@ Public Class reportedeconceptos
     ''' new selection still sends a code.
     ''' </summary>
     Private Sub CheckConceptos_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckConceptos.CheckedChanged
-        CmbEstado.Enabled = True
+        CmbConcepto.Enabled = True
         Dim ID As String
 
         ' Obtener el valor seleccionado en la columna oculta (numeric_value)
-        Dim selectedValue = Me.CmbEstado.SelectedValue
+        Dim selectedValue = Me.CmbConcepto.SelectedValue
 
         If Not selectedValue Is Nothing Then
 
@@ -602,7 +602,7 @@ Public Class reportedeconceptos
             ID = Convert.ToString(selectedValue)
 
             ' Actualizar el TextBox con el valor numérico
-            TxtEstado.Text = ID
+            TxtConcepto.Text = ID
         End If
     End Sub
 

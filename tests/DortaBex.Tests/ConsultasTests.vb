@@ -64,7 +64,7 @@ Public Class ConsultasTests
         Ejecutar(Sub()
                      Dim reporte = Formas.reportedeconceptos
                      reporte.Show()
-                     Assert.Contains("601", CType(reporte.CmbEstado.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("cod_producto"))))
+                     Assert.Contains("601", CType(reporte.CmbConcepto.DataSource, DataTable).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("cod_producto"))))
                      ' A click on the option already chosen leaves it chosen, as a radio button.
                      Clic(reporte.CheckGeneral)
                      Assert.True(reporte.CheckGeneral.Checked)
@@ -75,7 +75,7 @@ Public Class ConsultasTests
                      Dim total = CDec(ApiClient.GetDecimalValue(ApiClient.GetSync("reportes.total_por_rango", Hoy()), "total"))
                      Assert.Equal(Format(total, "##,##0.00"), reporte.txttotal.Text)
 
-                     reporte.CmbEstado.SelectedValue = "601"
+                     reporte.CmbConcepto.SelectedValue = "601"
                      Clic(reporte.CheckConceptos)
                      Assert.False(reporte.CheckGeneral.Checked)
                      reporte.btnmostrar.PerformClick()
