@@ -38,8 +38,7 @@ Module ApiClient
             Dim url As String = ApiBaseUrl & "?action=" & action
             Dim response As HttpResponseMessage = client.PostAsync(url, content).Result
             Dim json As String = response.Content.ReadAsStringAsync().Result
-            Dim jobj As JObject = JObject.Parse(json)
-            Return jobj
+            Return JObject.Parse(json)
         Catch ex As Exception
             Return JObject.Parse("{""success"":false,""data"":null,""message"":""" & ex.Message.Replace("""", "\""") & """}")
         End Try
@@ -53,8 +52,7 @@ Module ApiClient
             Dim url As String = ApiBaseUrl & "?action=" & action
             Dim response As HttpResponseMessage = client.PostAsync(url, content).Result
             Dim json As String = response.Content.ReadAsStringAsync().Result
-            Dim jobj As JObject = JObject.Parse(json)
-            Return jobj
+            Return JObject.Parse(json)
         Catch ex As Exception
             Return JObject.Parse("{""success"":false,""data"":null,""message"":""" & ex.Message.Replace("""", "\""") & """}")
         End Try
@@ -72,8 +70,7 @@ Module ApiClient
             Dim url As String = ApiBaseUrl & query
             Dim response As HttpResponseMessage = client.GetAsync(url).Result
             Dim json As String = response.Content.ReadAsStringAsync().Result
-            Dim jobj As JObject = JObject.Parse(json)
-            Return jobj
+            Return JObject.Parse(json)
         Catch ex As Exception
             Return JObject.Parse("{""success"":false,""data"":null,""message"":""" & ex.Message.Replace("""", "\""") & """}")
         End Try
