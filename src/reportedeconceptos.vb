@@ -488,7 +488,7 @@ Public Class reportedeconceptos
                 Dim response2 As JObject = ApiClient.GetSync("reportes.total_por_rango", parametros1)
 
                 Dim tot As Double = Convert.ToDouble(ApiClient.GetDecimalValue(response2, "total"))
-                txttotal.Text = Format((tot), "##,##0.00")
+                txttotal.Text = Format(tot, "##,##0.00")
 
 
 
