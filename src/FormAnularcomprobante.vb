@@ -19,8 +19,7 @@ Public Class FormAnularcomprobante
                 Dim response As JObject = ApiClient.GetSync("comprobantes.obtener_por_numero", queryParams)
 
                 If response IsNot Nothing AndAlso ApiClient.GetBoolValue(response, "success") Then
-                    ' Fields are read from the top level of the response, not from a nested
-                    ' object.
+                    ' GetStringValue reads each field from the response's data object.
                     TxtNcomprobante.Text = ApiClient.GetStringValue(response, "num_comprobante")
                     TxtDni.Text = ApiClient.GetStringValue(response, "dni_cliente")
                     TxtApellidosNombres.Text = ApiClient.GetStringValue(response, "cliente")
